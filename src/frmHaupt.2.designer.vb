@@ -1,0 +1,49 @@
+Partial Class frmHaupt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuDaten As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuOptinen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDrucken As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuListe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtLocator As System.Windows.Forms.TextBox
+    Friend WithEvents txtDok As System.Windows.Forms.TextBox
+    Friend WithEvents txtRSTab As System.Windows.Forms.TextBox
+    Friend WithEvents txtRSTan As System.Windows.Forms.TextBox
+    Friend WithEvents txtQTH As System.Windows.Forms.TextBox
+    Friend WithEvents txtName As System.Windows.Forms.TextBox
+    Friend WithEvents txtRufzeichen As System.Windows.Forms.TextBox
+    Friend WithEvents txtDatum As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtEndZeit As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents txtZeit As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents cboBetriebsart As System.Windows.Forms.ComboBox
+    Friend WithEvents txtBemerkung As System.Windows.Forms.TextBox
+    Friend WithEvents cboFrequenz As System.Windows.Forms.ComboBox
+    Friend WithEvents chkab As System.Windows.Forms.CheckBox
+    Friend WithEvents chkan As System.Windows.Forms.CheckBox
+    Friend WithEvents chkkeine As System.Windows.Forms.CheckBox
+    Friend WithEvents cmdQTHAnzeige As System.Windows.Forms.Button
+    Friend WithEvents cmdEntfernung As System.Windows.Forms.Button
+    Friend WithEvents cmdLöschen As System.Windows.Forms.Button
+    Friend WithEvents cmdÜbernehmen As System.Windows.Forms.Button
+    Friend WithEvents lblLand As System.Windows.Forms.Label
+    Friend WithEvents txtErweiterung As System.Windows.Forms.TextBox
+    Friend WithEvents ContextListe As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents mnuRücksetzen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuÄndern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLöschen As System.Windows.Forms.ToolStripMenuItem
+End Class

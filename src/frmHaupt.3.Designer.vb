@@ -1,0 +1,56 @@
+Partial Class frmHaupt
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuLogbuch As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents timZeit As System.Windows.Forms.Timer
+    Friend WithEvents mnuEchtzeit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNeuLaden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSichern As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents nmuLaden As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMixw As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoganhängen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuADFIImport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuADFIExport As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEnde As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUTC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuÜbername As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKartenleaut As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLocator As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSommerzeit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDruckenLog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDruckenAufkleber As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDruckenKarte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPflegen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSuchen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEinsetzen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAlt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents opendialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents mnuafuLogS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMixWS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAfuLogL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMixWL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEntfernung As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAufkAlle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAufkQSL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKarteAlle As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKarteQSL As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DaGrListe As System.Windows.Forms.DataGridView
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents cmdSuchen As System.Windows.Forms.Button
+    Friend WithEvents mnuAutoSuche As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Kartendruck As System.Drawing.Printing.PrintDocument
+    Friend WithEvents AufkleberDruck As System.Drawing.Printing.PrintDocument
+    Friend WithEvents mnuLogGes As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLogAus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEigen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFremd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLogGe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLogau As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStatistik As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStatisEinst As System.Windows.Forms.ToolStripMenuItem
+End Class
