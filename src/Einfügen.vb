@@ -1,0 +1,4 @@
+Module Einfügen
+    Public Sub a()
+    End Sub
+End Module

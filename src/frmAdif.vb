@@ -1,0 +1,3 @@
+Public Class frmAdif
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,3 @@
+Public Class frmAnhängen
+    Inherits System.Windows.Forms.Form
+End Class

@@ -1,0 +1,6 @@
+Partial Public Class frmHaupt
+    Sub Löschen()
+    End Sub
+    Sub Zeit()
+    End Sub
+End Class
