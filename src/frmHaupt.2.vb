@@ -443,7 +443,7 @@ Partial Public Class frmHaupt
         DatenSich_Lad.DXCCLaden()
 
         DaGrListe.Columns("Zeit").DefaultCellStyle.Format = "t"
-        DaGrListe.Columns("EndZeit").DefaultCellStyle.Format = "t"
+        DaGrListe.Columns("Endzeit").DefaultCellStyle.Format = "t"
         ' NR stays in cell 0 even when hidden; delete, edit and DBWLaden all read it from there.
         DaGrListe.Columns(0).Visible = False
         If Werte.Start = True Then

@@ -68,7 +68,7 @@ Partial Public Class frmHaupt
 
         ' The form width is 29 plus all sixteen column widths plus 125, e.g. columns totalling
         ' 1000 give 1154; it also becomes the maximum width, with height capped at 900.
-        breite = 29 + DaGrListe.Columns("Rufzeichen").Width + DaGrListe.Columns("Erweiterung").Width + DaGrListe.Columns("Zeit").Width + DaGrListe.Columns("endzeit").Width + DaGrListe.Columns("Name").Width + DaGrListe.Columns("QTH").Width + DaGrListe.Columns("Betriebsart").Width + DaGrListe.Columns("Frequenz").Width + DaGrListe.Columns("DOK").Width + DaGrListe.Columns("Locator").Width + DaGrListe.Columns("RST").Width + DaGrListe.Columns("RSTab").Width + DaGrListe.Columns("keineQSL").Width + DaGrListe.Columns("QSLan").Width + DaGrListe.Columns("QSLab").Width + DaGrListe.Columns("Bemerkung").Width + 125
+        breite = 29 + DaGrListe.Columns("Rufzeichen").Width + DaGrListe.Columns("Erweiterung").Width + DaGrListe.Columns("Zeit").Width + DaGrListe.Columns("Endzeit").Width + DaGrListe.Columns("Name").Width + DaGrListe.Columns("QTH").Width + DaGrListe.Columns("Betriebsart").Width + DaGrListe.Columns("Frequenz").Width + DaGrListe.Columns("DOK").Width + DaGrListe.Columns("Locator").Width + DaGrListe.Columns("RST").Width + DaGrListe.Columns("RSTab").Width + DaGrListe.Columns("keineQSL").Width + DaGrListe.Columns("QSLan").Width + DaGrListe.Columns("QSLab").Width + DaGrListe.Columns("Bemerkung").Width + 125
 
         Werte.ListBreite = breite
 
