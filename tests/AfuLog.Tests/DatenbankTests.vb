@@ -43,10 +43,7 @@ Public Class DatenbankTests
     Public Sub AltesLogbuchFehlerhafterSatzInFehlerliste()
         Dim Haupt As frmHaupt = Anmelden()
         Dim Meldung As String = ""
-        Dann(Sub(f)
-                 Forms.frmAlt.openalt.FileName = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Alt.mdb")
-                 f.DialogResult = DialogResult.Cancel
-             End Sub)
+        Datei(Forms.frmAlt.openalt, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Alt.mdb"))
         Dann(Sub(f)
                  Forms.frmAlt.cmdOK.PerformClick()
                  Meldung = Forms.frmAlt.Label1.Text
@@ -63,6 +60,67 @@ Public Class DatenbankTests
         Assert.Equal(True, Satz("QSLab"))
         ' Der Name mit 20 Zeichen passt nicht in das Feld (15).
         Assert.StartsWith("F5XYZ;", IO.File.ReadAllText(IO.Path.Combine(Werte.Ort, "Fehler.log")))
+        Beenden()
+    End Sub
+
+    <Fact>
+    Public Sub QsoAendernUndLoeschen()
+        Dim Haupt As frmHaupt = Anmelden()
+        Eintragen("DL1ABC")
+        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(0).Cells(1)
+        Haupt.mnuÄndern.PerformClick()
+        Assert.Equal("14:30:00", Haupt.txtZeit.Text)
+        Haupt.txtName.Text = "Hans"
+        Haupt.cmdÜbernehmen.PerformClick()
+        Assert.Equal("Hans", Haupt.LogViev(0)("Name"))
+        Assert.Equal(#12/30/1899 2:30:00 PM#, Haupt.LogViev(0)("Zeit"))
+        Assert.Equal("Übernehmen", Haupt.cmdÜbernehmen.Text)
+
+        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(0).Cells(1)
+        Antworten(DialogResult.No)
+        Haupt.mnuLöschen.PerformClick()
+        Assert.Equal(1, Haupt.LogViev.Count)
+        Antworten(DialogResult.Yes)
+        Haupt.mnuLöschen.PerformClick()
+        Assert.Equal(0, Haupt.LogViev.Count)
+        Beenden()
+    End Sub
+
+    <Fact>
+    Public Sub LogbuchSichernUndLaden()
+        Dim Haupt As frmHaupt = Anmelden()
+        Dim Sicherung As String = IO.Path.Combine(Werte.Ort, "Sicherung.sic")
+        Eintragen("DL1ABC")
+        Datei(Haupt.SaveDialog, Sicherung)
+        Haupt.mnuafuLogS.PerformClick()
+        Eintragen("F5XYZ")
+        Assert.Equal(2, Haupt.LogViev.Count)
+        Datei(Haupt.opendialog, Sicherung)
+        Antworten(DialogResult.Yes)
+        Haupt.mnuAfuLogL.PerformClick()
+        Assert.Equal(1, Haupt.LogViev.Count)
+        Assert.Equal("DL1ABC", Haupt.LogViev(0)("Rufzeichen"))
+        Beenden()
+    End Sub
+
+    <Fact>
+    Public Sub MixwLogWirdUebernommen()
+        Dim Haupt As frmHaupt = Anmelden()
+        ' Felder: 1 Rufzeichen, 2 Zeitpunkt, 3 Dauer in s, 4 QSL ab, 5 QSL an, 6 Frequenz in Hz, 9 Mode,
+        ' 10 RST ab, 11 RST an, 14 Name, 15 QTH, 16 Bemerkung, 17 DOK, 21 Locator
+        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";DL1ABC/P;20090701143000;120;;x;14070000;;;SSB;59;57;;;Hans;Berlin;;D01;;;;JO62QM" & vbCrLf)
+        Dann(Sub(f)
+                 Forms.frmMixw.cmdOK.PerformClick()
+                 f.Close()
+             End Sub)
+        Haupt.mnuEigen.PerformClick()
+        Dim Satz As DataRowView = Haupt.LogViev(0)
+        Assert.Equal("DL1ABC", Satz("Rufzeichen"))
+        Assert.Equal("P", Satz("Erweiterung"))
+        Assert.Equal(#12/30/1899 2:32:00 PM#, Satz("Endzeit"))
+        Assert.Equal("14070", Satz("Frequenz"))
+        Assert.Equal(True, Satz("QSLan"))
+        Assert.Equal(False, Satz("QSLab"))
         Beenden()
     End Sub
 End Class

@@ -23,6 +23,10 @@ Module Umgebung
     ''' Ordner (Ort). Die programmweiten Werte beginnen leer.
     ''' </summary>
     Function NeuerOrdner() As String
+        ' Was ein fehlgeschlagener Test offen ließ, wird geschlossen.
+        For Each Fenster As Form In Application.OpenForms.Cast(Of Form).ToArray()
+            Fenster.Close()
+        Next
         Dim Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), "AfuLogTest_" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(Ordner)
         For Each Datei As String In IO.Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory)
@@ -54,6 +58,19 @@ Module Umgebung
     End Function
 
     ''' <summary>
+    ''' Trägt ein QSO im Hauptfenster ein wie der Benutzer: Felder füllen, dann "Übernehmen".
+    ''' </summary>
+    Sub Eintragen(ByVal Rufzeichen As String, Optional ByVal Datum As String = "15.12.2026", Optional ByVal Zeit As String = "14:30:00", Optional ByVal Frequenz As String = "14070")
+        With Forms.frmHaupt
+            .txtRufzeichen.Text = Rufzeichen
+            .txtDatum.Text = Datum
+            .txtZeit.Text = Zeit
+            .cboFrequenz.Text = Frequenz
+            .cmdÜbernehmen.PerformClick()
+        End With
+    End Sub
+
+    ''' <summary>
     ''' Schließt das Hauptfenster wie der Benutzer (Einstellungen werden gesichert).
     ''' </summary>
     Sub Beenden()
@@ -67,6 +84,18 @@ Module Umgebung
     Sub Dann(ByVal Schritt As Action(Of Form))
         Schritte.Enqueue(Schritt)
         Uhr.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Im nächsten Dateidialog wird diese Datei gewählt wie vom Benutzer: Name eintippen, dann
+    ''' "Öffnen" bzw. "Speichern".
+    ''' </summary>
+    Sub Datei(ByVal Dialog As FileDialog, ByVal Pfad As String)
+        Dann(Sub(f)
+                 Dim Art As Type = GetType(FileDialog)
+                 CType(Art.GetField("fileNameComboBox", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialog), ComboBox).Text = Pfad
+                 CType(Art.GetField("openSaveButton", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Dialog), Button).PerformClick()
+             End Sub)
     End Sub
 
     ''' <summary>
@@ -84,7 +113,14 @@ Module Umgebung
         For Each Fenster As Form In Application.OpenForms
             If Fenster.Modal AndAlso Fenster.Visible Then Dialog = Fenster
         Next
-        If Dialog IsNot Nothing Then Schritte.Dequeue()(Dialog)
+        If Dialog Is Nothing Then Exit Sub
+        ' Der Schritt läuft nach dem Tick, damit die Uhr auch in einem Dialog tickt, den er öffnet.
+        Dim Schritt As Action(Of Form) = Schritte.Dequeue()
+        Uhr.Stop()
+        Dialog.BeginInvoke(Sub()
+                               Uhr.Start()
+                               Schritt(Dialog)
+                           End Sub)
     End Sub
 
     ''' <summary>

@@ -1,0 +1,41 @@
+''' <summary>
+''' Logbuch wählen: neu anlegen (mit Passwort), wechseln nur mit dem richtigen Passwort.
+''' </summary>
+Public Class LogbuchTests
+    <Fact>
+    Public Sub NeuesLogbuchAnlegenUndWechseln()
+        Dim Haupt As frmHaupt = Anmelden()
+        Dann(Sub(f)
+                 Forms.frmLogbuch.cmdNeu.PerformClick()
+             End Sub)
+        Dann(Sub(f)
+                 Forms.frmNeu.txtNeuRufzeichen.Text = "DL2NEU"
+                 Forms.frmNeu.txtPasswort.Text = "geheim"
+                 Forms.frmNeu.txtNeuPasswort.Text = "geheim"
+                 Forms.frmNeu.cmdAnlegen.PerformClick()
+             End Sub)
+        Antworten(DialogResult.OK)
+        ' Falsches Passwort: Meldung, das Logbuch bleibt.
+        Dann(Sub(f)
+                 Forms.frmLogbuch.DaGrLogbuch.CurrentCell = Forms.frmLogbuch.DaGrLogbuch.Rows(1).Cells(1)
+                 Forms.frmLogbuch.cmdÜbernehmen.PerformClick()
+             End Sub)
+        Dann(Sub(f)
+                 Forms.frmPasswort.txtPasswort.Text = "falsch"
+                 Forms.frmPasswort.Button1.PerformClick()
+             End Sub)
+        Antworten(DialogResult.OK)
+        Dann(Sub(f)
+                 Forms.frmLogbuch.cmdÜbernehmen.PerformClick()
+             End Sub)
+        Dann(Sub(f)
+                 Forms.frmPasswort.txtPasswort.Text = "geheim"
+                 Forms.frmPasswort.Button1.PerformClick()
+             End Sub)
+        Haupt.mnuLogbuch.PerformClick()
+
+        Assert.True(IO.File.Exists(IO.Path.Combine(Werte.Ort, "DL2NEU.mdb")))
+        Assert.Equal("Logbuch für DL2NEU mit 0 QSO's", Haupt.Text)
+        Beenden()
+    End Sub
+End Class
