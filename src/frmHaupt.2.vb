@@ -133,14 +133,17 @@ Partial Public Class frmHaupt
 
         Logcmd.Connection = LogCon
         LogDataSet.Clear()
-        LogViev = Nothing
+        ' Monos DataGridView baut zu jeder neuen Datenquelle die Spalten neu auf (Breiten, Formate und
+        ' die verborgene NR gingen verloren); LogViev wird daher nur einmal angelegt und sonst nur
+        ' vom Suchfilter befreit.
+        If LogViev IsNot Nothing Then LogViev.RowFilter = ""
 
         LogCon.Open()
         LogAdapter = New OleDbDataAdapter("SELECT * FROM Daten", LogCon)
         LogAdapter.Fill(LogDataSet, "Daten")
         ' Two views of one table: LogViev is filtered and sorted for the grid, Wertviev is used
         ' only to find the next NR.
-        LogViev = New DataView(LogDataSet.Tables("Daten"))
+        If LogViev Is Nothing Then LogViev = New DataView(LogDataSet.Tables("Daten"))
         Wertviev = New DataView(LogDataSet.Tables("Daten"))
         LogCon.Close()
         ' The sort is set before the view is bound, so the grid first appears newest first.
