@@ -20,6 +20,9 @@ Public Class frmStart
         ' Stopped first, because ticks keep firing while the modal main window is open.
         TimerStart.Enabled = False
         frmHaupt.ShowDialog()
+        ' Mono schließt ein Fenster nicht, solange ein modaler Dialog es sperrt: frmHaupt_FormClosed
+        ' erreicht das Startfenster dort nicht, also schließt es sich nach dem Hauptfenster selbst.
+        Close()
     End Sub
     Private Sub frmStart_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim ellipse As Graphics = Me.CreateGraphics
