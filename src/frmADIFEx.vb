@@ -102,7 +102,7 @@ Public Class frmADIFEx
             ADIFDaten.QSLan = False
             ADIFDaten.KeineQSL = False
             ADIFDaten.Rufzeichen = frmHaupt.DaGrListe.Rows(I).Cells(1).Value
-            ADIFDaten.Erweiterung = frmHaupt.LogViev.Table.Rows(I)(2)
+            ADIFDaten.Erweiterung = frmHaupt.DaGrListe.Rows(I).Cells(2).Value
             ' A non-empty extension is joined with a slash, e.g. "ABC" and "P" give "ABC/P".
             If ADIFDaten.Erweiterung <> "" Then ADIFDaten.Rufzeichen = ADIFDaten.Rufzeichen & "/" & ADIFDaten.Erweiterung
 
