@@ -64,4 +64,29 @@ Public Class DXCCTests
         Assert.Equal("2  gearbeitet Deutschland,Frankreich", Neu)
         Beenden()
     End Sub
+
+    <Fact>
+    Public Sub DOKMeldungUndStatistik()
+        Dim Haupt As frmHaupt = Anmelden()
+        Haupt.mnuDOKAn.PerformClick()
+        Haupt.txtDok.Text = "D01"
+        Taste(Haupt.txtDok, Keys.Enter)
+        Assert.Equal(" Neuer DOK", Haupt.lblLand.Text)
+        Haupt.txtDok.Text = "D01"
+        Eintragen("DL1ABC")
+        Haupt.lblLand.Text = ""
+        Haupt.txtDok.Text = "D01"
+        Taste(Haupt.txtDok, Keys.Enter)
+        Assert.Equal("", Haupt.lblLand.Text)
+
+        Dim Gearbeitet As String = ""
+        Dann(Sub(f)
+                 Forms.frmDOK.cmdGearbeitet.PerformClick()
+                 Gearbeitet = Forms.frmDOK.Label1.Text & " " & String.Join(",", Forms.frmDOK.ListBox1.Items.Cast(Of String))
+                 f.Close()
+             End Sub)
+        Haupt.mnuDOK.PerformClick()
+        Assert.Equal("1  gearbeitet D01", Gearbeitet)
+        Beenden()
+    End Sub
 End Class
