@@ -139,23 +139,25 @@ Partial Public Class frmHaupt
         lblLand.Text = Z & "  Druckaufträge  an Drucker gesendet"
     End Sub
     Private Sub Kartendruck_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles Kartendruck.PrintPage
-        ' Page units are millimetres and each Y is taken from 200, so a configured Y of 30 is
-        ' drawn 170 mm from the top edge.
-        e.Graphics.PageUnit = Drawing.GraphicsUnit.Millimeter
-        If KartenDat.RfzDr = True Then e.Graphics.DrawString(Druckwerte.Rufzeichen, KartenDat.RfzFond, New SolidBrush(KartenDat.RfzColor), KartenDat.RfzX, 200 - KartenDat.RfzY)
-        If KartenDat.DatDr = True Then e.Graphics.DrawString(Druckwerte.Datum, KartenDat.DatFond, New SolidBrush(KartenDat.DatColor), KartenDat.DatX, 200 - KartenDat.DatY)
-        If KartenDat.ZeitDr = True Then e.Graphics.DrawString(Druckwerte.Zeit, KartenDat.ZeitFond, New SolidBrush(KartenDat.ZeitColor), KartenDat.ZeitX, 200 - KartenDat.ZeitY)
-        If KartenDat.ModDr = True Then e.Graphics.DrawString(Druckwerte.Mode, KartenDat.ModFond, New SolidBrush(KartenDat.ModColor), KartenDat.ModX, 200 - KartenDat.ModY)
-        If KartenDat.FreqDr = True Then e.Graphics.DrawString(Druckwerte.Frequenz, KartenDat.FreqFond, New SolidBrush(KartenDat.FreqColor), KartenDat.FreqX, 200 - KartenDat.FreqY)
-        If KartenDat.RSTDr = True Then e.Graphics.DrawString(Druckwerte.RST, KartenDat.RSTFond, New SolidBrush(KartenDat.RSTColor), KartenDat.RSTX, 200 - KartenDat.RSTY)
-        If KartenDat.QSODr = True Then e.Graphics.DrawString("X", KartenDat.QSOFond, New SolidBrush(KartenDat.QSOColor), KartenDat.QSOX, 200 - KartenDat.QSOY)
-        If KartenDat.SWLDr = True Then e.Graphics.DrawString("X", KartenDat.SWLFond, New SolidBrush(KartenDat.SWLColor), KartenDat.SWLX, 200 - KartenDat.SWLY)
+        ' Positions are millimetres and each Y is taken from 200, so a configured Y of 30 is
+        ' drawn 170 mm from the top edge. Mono sets printed text in points whatever the page unit,
+        ' so the millimetres are drawn as points.
+        e.Graphics.PageUnit = Drawing.GraphicsUnit.Point
+        Dim mm As Single = 72 / 25.4F
+        If KartenDat.RfzDr = True Then e.Graphics.DrawString(Druckwerte.Rufzeichen, KartenDat.RfzFond, New SolidBrush(KartenDat.RfzColor), KartenDat.RfzX * mm, (200 - KartenDat.RfzY) * mm)
+        If KartenDat.DatDr = True Then e.Graphics.DrawString(Druckwerte.Datum, KartenDat.DatFond, New SolidBrush(KartenDat.DatColor), KartenDat.DatX * mm, (200 - KartenDat.DatY) * mm)
+        If KartenDat.ZeitDr = True Then e.Graphics.DrawString(Druckwerte.Zeit, KartenDat.ZeitFond, New SolidBrush(KartenDat.ZeitColor), KartenDat.ZeitX * mm, (200 - KartenDat.ZeitY) * mm)
+        If KartenDat.ModDr = True Then e.Graphics.DrawString(Druckwerte.Mode, KartenDat.ModFond, New SolidBrush(KartenDat.ModColor), KartenDat.ModX * mm, (200 - KartenDat.ModY) * mm)
+        If KartenDat.FreqDr = True Then e.Graphics.DrawString(Druckwerte.Frequenz, KartenDat.FreqFond, New SolidBrush(KartenDat.FreqColor), KartenDat.FreqX * mm, (200 - KartenDat.FreqY) * mm)
+        If KartenDat.RSTDr = True Then e.Graphics.DrawString(Druckwerte.RST, KartenDat.RSTFond, New SolidBrush(KartenDat.RSTColor), KartenDat.RSTX * mm, (200 - KartenDat.RSTY) * mm)
+        If KartenDat.QSODr = True Then e.Graphics.DrawString("X", KartenDat.QSOFond, New SolidBrush(KartenDat.QSOColor), KartenDat.QSOX * mm, (200 - KartenDat.QSOY) * mm)
+        If KartenDat.SWLDr = True Then e.Graphics.DrawString("X", KartenDat.SWLFond, New SolidBrush(KartenDat.SWLColor), KartenDat.SWLX * mm, (200 - KartenDat.SWLY) * mm)
         ' The PSE and TNX marks exclude each other: PSE shows only when the PSE flag is false, TNX
         ' only when it is true.
-        If KartenDat.PSEDr = True Then If Druckwerte.PSE = False Then e.Graphics.DrawString("x", KartenDat.PSEFond, New SolidBrush(KartenDat.PSEColor), KartenDat.PSEX, 200 - KartenDat.PSEY)
-        If KartenDat.TNXDr = True Then If Druckwerte.PSE = True Then e.Graphics.DrawString("x", KartenDat.TNXFond, New SolidBrush(KartenDat.TNXColor), KartenDat.TNXX, 200 - KartenDat.TNXY)
-        If KartenDat.Txt1Dr = True Then e.Graphics.DrawString(KartenDat.Txt1Txt, KartenDat.Txt1Fond, New SolidBrush(KartenDat.Txt1Color), KartenDat.Txt1X, 200 - KartenDat.Txt1Y)
-        If KartenDat.Txt2Dr = True Then e.Graphics.DrawString(KartenDat.Txt2Txt, KartenDat.Txt2Fond, New SolidBrush(KartenDat.Txt2Color), KartenDat.Txt2X, 200 - KartenDat.Txt2Y)
+        If KartenDat.PSEDr = True Then If Druckwerte.PSE = False Then e.Graphics.DrawString("x", KartenDat.PSEFond, New SolidBrush(KartenDat.PSEColor), KartenDat.PSEX * mm, (200 - KartenDat.PSEY) * mm)
+        If KartenDat.TNXDr = True Then If Druckwerte.PSE = True Then e.Graphics.DrawString("x", KartenDat.TNXFond, New SolidBrush(KartenDat.TNXColor), KartenDat.TNXX * mm, (200 - KartenDat.TNXY) * mm)
+        If KartenDat.Txt1Dr = True Then e.Graphics.DrawString(KartenDat.Txt1Txt, KartenDat.Txt1Fond, New SolidBrush(KartenDat.Txt1Color), KartenDat.Txt1X * mm, (200 - KartenDat.Txt1Y) * mm)
+        If KartenDat.Txt2Dr = True Then e.Graphics.DrawString(KartenDat.Txt2Txt, KartenDat.Txt2Fond, New SolidBrush(KartenDat.Txt2Color), KartenDat.Txt2X * mm, (200 - KartenDat.Txt2Y) * mm)
 
     End Sub
 

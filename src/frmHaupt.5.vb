@@ -42,14 +42,11 @@ Partial Public Class frmHaupt
                 Werte.Aufkleberwerte(zaehler).Mode = Me.DaGrListe.Rows(i).Cells(9).Value
                 Werte.Aufkleberwerte(zaehler).RST = Me.DaGrListe.Rows(i).Cells(13).Value
                 Werte.Aufkleberwerte(zaehler).SatzNR = Me.DaGrListe.Rows(i).Cells(0).Value
-                ' Halt is set only on the entry whose index equals the width of the range, which
-                ' is reached only when no row in the range was skipped.
-                If zaehler = Endwert - Startwert Then
-                    Werte.Aufkleberwerte(zaehler).Halt = True
-                End If
                 zaehler += 1
             End If
         Next
+        ' Halt marks the last collected entry, where the label printing stops.
+        Werte.Aufkleberwerte(UBound(Werte.Aufkleberwerte)).Halt = True
         Dim GesAnz As Integer = Werte.Aufkleberwerte.Length
         Dim Fenster As MsgBoxResult
         Fenster = MsgBox(CStr(GesAnz) & "  Aufkleber ausgewählt  Druck starten ?", MsgBoxStyle.YesNo)
@@ -70,7 +67,8 @@ Partial Public Class frmHaupt
             If Fenster = MsgBoxResult.Cancel Then Exit Sub
         End If
         ' The first sheet is printed before AufklAnz is reset, so only that sheet starts after the
-        ' used labels; later sheets start at label one.
+        ' used labels; later sheets start at label one. Every run starts with the first entry.
+        Werte.AufklStart = 1
         AufkleberDruck.Print()
         Werte.AufklAnz = 0
         For i = 1 To strunden
@@ -91,6 +89,29 @@ Partial Public Class frmHaupt
         Aktualisieren()
 
     End Sub
+
+    ''' <summary>
+    ''' Prints one label sheet (A4, 3 across and 7 down, row by row). The first Werte.AufklAnz
+    ''' places stay free; the labels start at entry number Werte.AufklStart (1 = first) and end
+    ''' at the sheet's end or at the entry marked Halt. AufklStart is left at the next entry.
+    ''' </summary>
+    Private Sub AufkleberDruck_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles AufkleberDruck.PrintPage
+        ' Points, as Mono places printed text in points whatever the unit; PageBounds is in 1/100 inch.
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim Breite As Single = e.PageBounds.Width * 0.72 / 3
+        Dim Höhe As Single = e.PageBounds.Height * 0.72 / 7
+        Dim Schrift As New Font("Arial", 10)
+        For Platz = Werte.AufklAnz To 20
+            With Werte.Aufkleberwerte(Werte.AufklStart - 1)
+                Dim Aufkleber As String = .Rufzeichen & vbCrLf & .Datum.ToString("d") & "  " & .Zeit.ToString("t") & " UTC" & vbCrLf & _
+                    .Frequenz & " kHz  " & .Mode & vbCrLf & "RST " & .RST
+                e.Graphics.DrawString(Aufkleber, Schrift, Brushes.Black, New RectangleF((Platz Mod 3) * Breite + 14, (Platz \ 3) * Höhe + 14, Breite - 28, Höhe - 28))
+                Werte.AufklStart += 1
+                If .Halt Then Exit For
+            End With
+        Next
+    End Sub
+
     ''' <summary>
     ''' Clears the printed mark on every row of the range, whatever its current state.
     ''' </summary>
@@ -135,10 +156,11 @@ Partial Public Class frmHaupt
 
     Private Sub mnuLogGes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuLogGes.Click
 
-        Werte.Druckauswahl = 1
+        DruckAuswa = 1
         Startwert = 0
-        Endwert = DaGrListe.Rows.Count
+        Endwert = DaGrListe.Rows.Count - 1
         LogDrucken()
+        DruckAuswa = 0
     End Sub
 
     ''' <summary>
@@ -275,7 +297,11 @@ Partial Public Class frmHaupt
         Dim zeichenprozeile As Integer
         Dim writingFont As Font = frmLogDruck.txtLogDruck.Font
         Dim format As New StringFormat()
-        Dim size As RectangleF = CType(e.MarginBounds, RectangleF)
+        ' Mono sets printed text in points whatever the page unit, so the page is laid out in points
+        ' (the margins come in 1/100 inch).
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Dim Rand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim size As RectangleF = Rand
         ' Shrinking by two lines at top and bottom leaves room for the header and the page number.
         size = RectangleF.Inflate(size, 0.0F, -2.0F * writingFont.GetHeight(e.Graphics))
         ' The text area is cut to whole lines, so no part line is drawn. Example: 644 units at a
@@ -299,7 +325,7 @@ Partial Public Class frmHaupt
             e.Graphics.DrawString(Kopf, _
                                   New Font("courier New", 8, Drawing.FontStyle.Bold), _
                                   Brushes.Black, _
-                                  CType(e.MarginBounds, RectangleF), format)
+                                  Rand, format)
 
             format.LineAlignment = StringAlignment.Far
             format.Alignment = StringAlignment.Center
@@ -307,7 +333,7 @@ Partial Public Class frmHaupt
            "S " & nummer, _
            writingFont, _
            Brushes.Black, _
-           CType(e.MarginBounds, RectangleF), _
+           Rand, _
            format)
 
         End If
@@ -370,7 +396,10 @@ Partial Public Class frmHaupt
             DXCC.Kenner = DXCC.Kenner.Substring(0, 3)
         End If
         DXCC.KennerSuchen()
-        lblLand.Text = DXCC.Land
+        ' With "Neuen DXCC anzeigen" on, a country not yet in the statistic gets the notice before it.
+        Statistig.Meldung = ""
+        If Einstellung.DXCC Then Statistig.DXCCAnzeige()
+        lblLand.Text = Statistig.Meldung & DXCC.Land
     End Sub
 
     Private Sub mnuEigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEigen.Click

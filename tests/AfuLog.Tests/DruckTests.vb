@@ -1,0 +1,145 @@
+Imports System.Drawing.Printing
+Imports System.Reflection
+
+''' <summary>
+''' Drucken: QSL-Aufkleber (3 × 7 je Bogen), das ganze Logbuch und die Fehlerliste. Statt auf den
+''' Drucker gehen die Seiten in Bilder (Bogen).
+''' </summary>
+Public Class DruckTests
+    ''' <summary>Jede Seite wird ein Bild der Seite, ein Bildpunkt je Punkt (1/72 Zoll) wie beim PDF-Drucker.</summary>
+    Private Class Bogen
+        Inherits PrintController
+        Public Seiten As New List(Of Bitmap)
+        Public Overrides Function OnStartPage(ByVal document As PrintDocument, ByVal e As PrintPageEventArgs) As Graphics
+            Seiten.Add(New Bitmap(CInt(e.PageBounds.Width * 0.72), CInt(e.PageBounds.Height * 0.72)))
+            Seiten(Seiten.Count - 1).SetResolution(72, 72)
+            Dim g As Graphics = Graphics.FromImage(Seiten(Seiten.Count - 1))
+            g.Clear(Color.White)
+            Return g
+        End Function
+    End Class
+
+    ''' <summary>Ein Klick in die Liste auf diese Zeile.</summary>
+    Private Sub Klick(ByVal Haupt As frmHaupt, ByVal Zeile As Integer)
+        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(Zeile).Cells(1)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Haupt.DaGrListe, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Die Nummern (1 bis 21, zeilenweise) der Aufkleber auf der Seite, die bedruckt sind.</summary>
+    Private Function Belegt(ByVal Seite As Bitmap) As List(Of Integer)
+        Dim Plätze As New List(Of Integer)
+        Dim b As Integer = Seite.Width \ 3, h As Integer = Seite.Height \ 7
+        For Platz = 0 To 20
+            For x = (Platz Mod 3) * b To (Platz Mod 3) * b + b - 1
+                For y = (Platz \ 3) * h To (Platz \ 3) * h + h - 1
+                    If Seite.GetPixel(x, y).R < 128 Then Plätze.Add(Platz + 1) : GoTo Weiter
+                Next
+            Next
+Weiter:
+        Next
+        Return Plätze
+    End Function
+
+    <Fact>
+    Public Sub AufkleberAbStartplatzBogenweiseUndAlsGesendetMarkiert()
+        Dim Haupt As frmHaupt = Anmelden()
+        Dim Drucker As New Bogen
+        Haupt.AufkleberDruck.PrintController = Drucker
+        For i = 1 To 5 : Eintragen("DL" & i & "AB", Zeit:="14:" & i.ToString("00") & ":00") : Next
+        ' 5 QSOs ab Aufkleber 4: eine Seite mit den Plätzen 4 bis 8.
+        Haupt.mnuAufkAlle.PerformClick()
+        Dann(Sub(f)
+                 Forms.frmAufkleber.Button4.PerformClick()
+                 Forms.frmAufkleber.cmdOK.PerformClick()
+             End Sub)
+        Antworten(DialogResult.Yes)
+        Klick(Haupt, 0) : Klick(Haupt, 4)
+        Assert.Equal(1, Drucker.Seiten.Count)
+        Assert.Equal({4, 5, 6, 7, 8}, Belegt(Drucker.Seiten(0)))
+        For Each Satz As DataRowView In Haupt.LogViev : Assert.Equal(True, Satz("QSLab")) : Next
+
+        ' 25 neue QSOs ab Aufkleber 1 (die 5 gesendeten fallen weg): zwei Bögen, kein leerer dritter.
+        For i = 6 To 30 : Eintragen("DL" & i & "AB", Zeit:="14:" & i.ToString("00") & ":00") : Next
+        Drucker.Seiten.Clear()
+        Haupt.mnuAufkAlle.PerformClick()
+        Dann(Sub(f) Forms.frmAufkleber.cmdOK.PerformClick())
+        Antworten(DialogResult.Yes, DialogResult.OK)
+        Klick(Haupt, 0) : Klick(Haupt, 29)
+        Assert.Equal(2, Drucker.Seiten.Count)
+        Assert.Equal(21, Belegt(Drucker.Seiten(0)).Count)
+        Assert.Equal({1, 2, 3, 4}, Belegt(Drucker.Seiten(1)))
+        Beenden()
+    End Sub
+
+    ''' <summary>Liest im Druckdialog den gesammelten Text und bricht ab.</summary>
+    Private Function Logdruck(ByVal Menü As ToolStripMenuItem, ByVal ParamArray Klicks() As Integer) As String()
+        Dim Text As String = Nothing
+        Dann(Sub(f)
+                 Text = Forms.frmLogDruck.txtLogDruck.Text
+                 f.DialogResult = DialogResult.Cancel
+             End Sub)
+        If Menü IsNot Nothing Then Menü.PerformClick()
+        For Each Zeile In Klicks : Klick(Forms.frmHaupt, Zeile) : Next
+        If Text Is Nothing Then Return Nothing
+        Return Text.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+    End Function
+
+    <Fact>
+    Public Sub LogbuchJedesQsoEinmalMitSeinenQslMarken()
+        Dim Haupt As frmHaupt = Anmelden()
+        Eintragen("DL1AB", Zeit:="14:01:00")
+        Haupt.chkab.Checked = True
+        Eintragen("DL2AB", Zeit:="14:02:00")
+        ' Ausgewählt: nur die angeklickte Zeile.
+        Assert.Single(Logdruck(Haupt.mnuLogAus, 1, 1))
+        ' Gesamt: neueste zuerst; QSLab ist nur beim zweiten QSO gesetzt.
+        Dim Zeilen() As String = Logdruck(Haupt.mnuLogGes)
+        Assert.Equal(2, Zeilen.Length)
+        Assert.StartsWith("1     DL2AB ", Zeilen(0))
+        Assert.EndsWith("  X  " & Space(13), Zeilen(0))
+        Assert.StartsWith("2     DL1AB ", Zeilen(1))
+        Assert.EndsWith(Space(18), Zeilen(1))
+        ' Danach wählt und druckt ein Klick in die Liste nichts.
+        Assert.Null(Logdruck(Nothing, 0))
+        Assert.NotEqual("Enddatensatz anklicken", Haupt.lblLand.Text)
+        Beenden()
+    End Sub
+
+    <Fact>
+    Public Sub FehlerlisteWirdGedruckt()
+        NeuerOrdner()
+        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "Fehler.log"), "F5XYZ;Name zu lang" & vbCrLf)
+        Dim Liste As frmfehlerliste = Forms.frmfehlerliste
+        Liste.Show()
+        Dim Drucker As New Bogen
+        CType(GetType(frmfehlerliste).GetProperty("doc", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Liste), PrintDocument).PrintController = Drucker
+        Antworten(DialogResult.OK)
+        Liste.mnuDrucken.PerformClick()
+        Assert.Equal(1, Drucker.Seiten.Count)
+        Liste.Close()
+    End Sub
+
+    <Fact>
+    Public Sub KarteJeQsoNachLayoutUndGesendet()
+        Dim Haupt As frmHaupt = Anmelden()
+        Dim Drucker As New Bogen
+        Haupt.Kartendruck.PrintController = Drucker
+        Eintragen("DL1AB")
+        Eintragen("DL2AB", Zeit:="14:31:00")
+        Haupt.mnuKarteAlle.PerformClick()
+        Klick(Haupt, 0) : Klick(Haupt, 1)
+        Assert.Equal(2, Drucker.Seiten.Count)
+        For Each Satz As DataRowView In Haupt.LogViev : Assert.Equal(True, Satz("QSLab")) : Next
+        ' Das Rufzeichen steht, wo das Layout es will: X und 200 - Y in Millimetern.
+        Dim x As Integer = CInt(Werte.KartenDat.RfzX * 72 / 25.4), y As Integer = CInt((200 - Werte.KartenDat.RfzY) * 72 / 25.4)
+        Dim Dunkel As Integer = 0
+        For i = x To x + 30
+            For j = y To y + 15
+                If Drucker.Seiten(0).GetPixel(i, j).R < 128 Then Dunkel += 1
+            Next
+        Next
+        Assert.True(Dunkel > 10)
+        Assert.Equal(Color.White.ToArgb, Drucker.Seiten(0).GetPixel(x - 20, y - 20).ToArgb)
+        Beenden()
+    End Sub
+End Class
