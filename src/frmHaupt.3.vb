@@ -533,7 +533,7 @@ Partial Public Class frmHaupt
         Next
         ' Fields count from 1 (A=1), hence the "- 1" on the letter terms. Squares add 2° of
         ' longitude per digit and 1° of latitude. Subsquares add 1/12° and 1/24°.
-        Lon1 = CSng(-179 + 20 * (Z(0) - 1) + 2 * Z(2) + (Z(4) - 1) / 12)
+        Lon1 = CSng(-180 + 20 * (Z(0) - 1) + 2 * Z(2) + (Z(4) - 1) / 12)
         Lat1 = CSng(-90 + 10 * (Z(1) - 1) + Z(3) + (Z(5) - 1) / 24)
 
         X = txtLocator.Text.ToString.ToCharArray
