@@ -142,4 +142,21 @@ Weiter:
         Assert.Equal(Color.White.ToArgb, Drucker.Seiten(0).GetPixel(x - 20, y - 20).ToArgb)
         Beenden()
     End Sub
+
+    <Fact>
+    Public Sub GesendetZuruecksetzen()
+        Dim Haupt As frmHaupt = Anmelden()
+        Haupt.chkab.Checked = True
+        Eintragen("DL1AB")
+        Haupt.chkab.Checked = True
+        Eintragen("DL2AB", Zeit:="14:31:00")
+        Haupt.chkab.Checked = True
+        Eintragen("DL3AB", Zeit:="14:32:00")
+        ' Drucken -> Rücksetzen: die angeklickten Zeilen 1 bis 2 (neueste zuerst) verlieren die Marke.
+        Haupt.mnuDruckRück.PerformClick()
+        Antworten(DialogResult.OK)
+        Klick(Haupt, 0) : Klick(Haupt, 1)
+        Assert.Equal({False, False, True}, Haupt.LogViev.Cast(Of DataRowView).Select(Function(r) CBool(r("QSLab"))).ToArray())
+        Beenden()
+    End Sub
 End Class

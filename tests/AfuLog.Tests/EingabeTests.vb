@@ -120,4 +120,16 @@ Public Class EingabeTests
         Assert.Equal(" keinen Locator ausgewählt", Haupt.lblLand.Text)
         Beenden()
     End Sub
+
+    <Fact>
+    Public Sub KarteZumLocator()
+        Dim Haupt As frmHaupt = Anmelden()
+        Haupt.txtLocator.Text = "JO31AB"
+        Haupt.cmdQTHAnzeige.PerformClick()
+        ' Der Kartendienst ist hier nicht erreichbar; die Adresse trägt die Mitte des Feldes.
+        Assert.Equal("http://maps.google.de/maps?q=51.062,6.042", Werte.Webadresse)
+        Assert.True(Forms.frmStandort.Visible)
+        Forms.frmStandort.Close()
+        Beenden()
+    End Sub
 End Class
