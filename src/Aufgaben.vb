@@ -81,4 +81,13 @@ Module Aufgaben
     Public Function ZuString(ByVal Schrift As Font) As String
         Return Schrift.Name & ", " & Schrift.Size & ", " & Schrift.Style.ToString
     End Function
+
+    ''' <summary>
+    ''' Mono sets printed text in points whatever the page unit, so a page is laid out in points:
+    ''' the page unit is switched and the margins (1/100 inch) come back in points.
+    ''' </summary>
+    Public Function RandInPunkten(ByVal e As Printing.PrintPageEventArgs) As RectangleF
+        e.Graphics.PageUnit = GraphicsUnit.Point
+        Return New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+    End Function
 End Module

@@ -297,10 +297,7 @@ Partial Public Class frmHaupt
         Dim zeichenprozeile As Integer
         Dim writingFont As Font = frmLogDruck.txtLogDruck.Font
         Dim format As New StringFormat()
-        ' Mono sets printed text in points whatever the page unit, so the page is laid out in points
-        ' (the margins come in 1/100 inch).
-        e.Graphics.PageUnit = GraphicsUnit.Point
-        Dim Rand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        Dim Rand As RectangleF = Aufgaben.RandInPunkten(e)
         Dim size As RectangleF = Rand
         ' Shrinking by two lines at top and bottom leaves room for the header and the page number.
         size = RectangleF.Inflate(size, 0.0F, -2.0F * writingFont.GetHeight(e.Graphics))

@@ -52,10 +52,7 @@ Public Class frmfehlerliste
 
         Dim schrift As Font = RichTextBox1.Font
         Dim format As New StringFormat
-        ' Mono sets printed text in points whatever the page unit, so the page is laid out in points
-        ' (the margins come in 1/100 inch).
-        e.Graphics.PageUnit = GraphicsUnit.Point
-        zwischen = New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+        zwischen = Aufgaben.RandInPunkten(e)
         ' Shrinks the text area by two line heights at top and bottom, leaving room for the header
         ' and the page number.
         speicher = RectangleF.Inflate(zwischen, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
