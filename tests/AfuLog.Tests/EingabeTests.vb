@@ -95,6 +95,10 @@ Public Class EingabeTests
         Haupt.txtRufzeichen.Text = "DL9NEU"
         Taste(Haupt.txtRufzeichen, Keys.Enter)
         Assert.Equal(0, Werte.QSOAnzahl)
+        ' Nur die Auto-Suche: ein neues Rufzeichen wird gemeldet.
+        Haupt.mnuEinsetzen.PerformClick()
+        Taste(Haupt.txtRufzeichen, Keys.Enter)
+        Assert.Equal("DL9NEU noch nicht gearbeitet !", Haupt.lblLand.Text)
         Beenden()
     End Sub
 

@@ -36,6 +36,26 @@ Public Class LogbuchTests
 
         Assert.True(IO.File.Exists(IO.Path.Combine(Werte.Ort, "DL2NEU.mdb")))
         Assert.Equal("Logbuch für DL2NEU mit 0 QSO's", Haupt.Text)
+
+        ' Das alte Logbuch löschen (ohne Passwort angelegt), mit seinen Dateien.
+        Dann(Sub(f)
+                 Forms.frmLogbuch.DaGrLogbuch.CurrentCell = Forms.frmLogbuch.DaGrLogbuch.Rows(0).Cells(1)
+                 Forms.frmLogbuch.cmdLöschen.PerformClick()
+             End Sub)
+        Antworten(DialogResult.Yes)
+        Dann(Sub(f)
+                 Forms.frmPasswort.txtPasswort.Text = ""
+                 Forms.frmPasswort.Button1.PerformClick()
+             End Sub)
+        Antworten(DialogResult.Yes)
+        Dim Zeilen As Integer
+        Dann(Sub(f)
+                 Zeilen = Forms.frmLogbuch.DaGrLogbuch.Rows.Count
+                 Forms.frmLogbuch.cmdAbbrechen.PerformClick()
+             End Sub)
+        Haupt.mnuLogbuch.PerformClick()
+        Assert.Equal(1, Zeilen)
+        Assert.False(IO.File.Exists(IO.Path.Combine(Werte.Ort, "DL1TST.mdb")))
         Beenden()
     End Sub
 End Class
