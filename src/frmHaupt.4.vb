@@ -45,6 +45,7 @@ Partial Public Class frmHaupt
                     DruckAuswa = 0
                 End If
                 If DruckAuswa = 5 Then
+                    DruckAuswa = 0
                     Antwort = MsgBox("sollen die " & Endwert - Startwert & " ausgewählten  Einträge zurückgesetzt werden ? ", MsgBoxStyle.OkCancel)
                     If Antwort = MsgBoxResult.Cancel Then
                         Exit Sub

@@ -157,6 +157,10 @@ Weiter:
         Antworten(DialogResult.OK)
         Klick(Haupt, 0) : Klick(Haupt, 1)
         Assert.Equal({False, False, True}, Haupt.LogViev.Cast(Of DataRowView).Select(Function(r) CBool(r("QSLab"))).ToArray())
+        ' Ein späterer Klick in die Liste setzt nichts mehr zurück.
+        Antworten(DialogResult.OK)
+        Klick(Haupt, 2)
+        Assert.Equal(True, Haupt.LogViev(2)("QSLab"))
         Beenden()
     End Sub
 End Class
