@@ -264,7 +264,8 @@ Partial Public Class frmHaupt
         setupdlg.PageSettings.Margins.Bottom = 41
         setupdlg.PageSettings.Margins.Left = 41
         setupdlg.PageSettings.Margins.Right = 41
-        setupdlg.PageSettings.Landscape = True
+        ' Mono keeps Landscape for the first page only; a landscape paper size holds for every page.
+        setupdlg.PageSettings.PaperSize = New PaperSize("A4 quer", 1169, 827)
         Dim printdlg As PrintDialog = New PrintDialog()
         printdlg.Document = doc
         printdlg.AllowSomePages = True
@@ -296,13 +297,14 @@ Partial Public Class frmHaupt
 
         Dim zeichenprozeile As Integer
         Dim writingFont As Font = frmLogDruck.txtLogDruck.Font
-        Dim format As New StringFormat()
+        ' LineLimit draws and counts whole lines only, as Mono's line pitch exceeds GetHeight.
+        Dim format As New StringFormat(StringFormatFlags.LineLimit)
         Dim Rand As RectangleF = Aufgaben.RandInPunkten(e)
         Dim size As RectangleF = Rand
         ' Shrinking by two lines at top and bottom leaves room for the header and the page number.
         size = RectangleF.Inflate(size, 0.0F, -2.0F * writingFont.GetHeight(e.Graphics))
-        ' The text area is cut to whole lines, so no part line is drawn. Example: 644 units at a
-        ' 14-unit line gives 46 lines.
+        ' The text area is cut to whole lines of GetHeight. Example: 644 units at a 14-unit line
+        ' gives 46 lines.
         zeichenprozeile = size.Height \ _
         writingFont.GetHeight(e.Graphics)
         size.Height = zeichenprozeile * _

@@ -22,7 +22,8 @@ Public Class frmfehlerliste
         pgd.PageSettings.Margins.Bottom = 41
         pgd.PageSettings.Margins.Left = 41
         pgd.PageSettings.Margins.Right = 41
-        pgd.PageSettings.Landscape = True
+        ' Mono keeps Landscape for the first page only; a landscape paper size holds for every page.
+        pgd.PageSettings.PaperSize = New PaperSize("A4 quer", 1169, 827)
         Dim dlg As New PrintDialog
         dlg.Document = doc
         dlg.AllowSomePages = True
@@ -51,15 +52,15 @@ Public Class frmfehlerliste
         Dim zeilen, verwendet As Integer
 
         Dim schrift As Font = RichTextBox1.Font
-        Dim format As New StringFormat
+        ' LineLimit draws and counts whole lines only, as Mono's line pitch exceeds GetHeight.
+        Dim format As New StringFormat(StringFormatFlags.LineLimit)
         zwischen = Aufgaben.RandInPunkten(e)
         ' Shrinks the text area by two line heights at top and bottom, leaving room for the header
         ' and the page number.
         speicher = RectangleF.Inflate(zwischen, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
         anzahlper = CInt((speicher.Height \ schrift.GetHeight(e.Graphics)))
 
-        ' Rounds down to whole lines, e.g. 636 high at 16 per line gives 39 lines and 624, so no
-        ' half line is drawn.
+        ' Rounds down to whole lines of GetHeight, e.g. 636 high at 16 per line gives 39 lines and 624.
         speicher.Height = anzahlper * RichTextBox1.Font.GetHeight(e.Graphics)
         If nummer >= von AndAlso zuDrucken.Length >= 0 Then
             format.Trimming = StringTrimming.Word

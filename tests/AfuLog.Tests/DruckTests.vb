@@ -105,18 +105,76 @@ Weiter:
         Beenden()
     End Sub
 
+    ''' <summary>
+    ''' Druckt wirklich auf den Standarddrucker, den PDF-Drucker von CUPS (README), und gibt die Seiten
+    ''' als Bilder (pdftoppm, ein Bildpunkt je Punkt). Keine Seite ist gedreht: Mono hielt Landscape
+    ''' nur für die erste Seite, die weiteren kamen hochkant und rechts abgeschnitten.
+    ''' </summary>
+    Private Function PdfDruck(ByVal Drucken As Action) As List(Of Bitmap)
+        Dim Ordner As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        IO.Directory.CreateDirectory(Ordner)
+        Dim Vorher As String() = IO.Directory.GetFiles(Ordner)
+        Antworten(DialogResult.OK)
+        Drucken()
+        Dim Pdf As String = Nothing
+        For i = 1 To 600
+            Pdf = IO.Directory.GetFiles(Ordner, "*.pdf").Except(Vorher).FirstOrDefault()
+            If Pdf IsNot Nothing AndAlso IO.File.ReadAllText(Pdf).TrimEnd().EndsWith("%%EOF") Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.DoesNotContain("/Rotate 90", IO.File.ReadAllText(Pdf))
+        Dim Bilder As String = IO.Path.Combine(Werte.Ort, "Seite")
+        Process.Start("pdftoppm", "-r 72 -png """ & Pdf & """ """ & Bilder & """").WaitForExit()
+        IO.File.Delete(Pdf)
+        Return IO.Directory.GetFiles(Werte.Ort, "Seite*.png").OrderBy(Function(f) f).Select(Function(f) New Bitmap(f)).ToList()
+    End Function
+
+    ''' <summary>Die Höhen der Zeilen (Bänder mit Tinte) einer Seite, von oben nach unten.</summary>
+    Private Function Zeilenhöhen(ByVal Seite As Bitmap) As List(Of Integer)
+        Dim Höhen As New List(Of Integer)
+        Dim Oben As Integer = -1
+        For y = 0 To Seite.Height - 1
+            Dim Tinte As Boolean = False
+            For x = 0 To Seite.Width - 1
+                If Seite.GetPixel(x, y).R < 128 Then Tinte = True : Exit For
+            Next
+            If Tinte AndAlso Oben < 0 Then Oben = y
+            If Not Tinte AndAlso Oben >= 0 Then Höhen.Add(y - Oben) : Oben = -1
+        Next
+        Return Höhen
+    End Function
+
     <Fact>
-    Public Sub FehlerlisteWirdGedruckt()
+    Public Sub FehlerlisteQuerMitGanzenZeilen()
         NeuerOrdner()
-        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "Fehler.log"), "F5XYZ;Name zu lang" & vbCrLf)
+        Dim Text As New Text.StringBuilder
+        For i = 1 To 90 : Text.AppendLine("<CALL:6>DL" & i & "ERR<FREQ:5>7.011<MODE:2>CW<EOR>") : Next
+        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "Fehler.log"), Text.ToString())
         Dim Liste As frmfehlerliste = Forms.frmfehlerliste
         Liste.Show()
-        Dim Drucker As New Bogen
-        CType(GetType(frmfehlerliste).GetProperty("doc", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(Liste), PrintDocument).PrintController = Drucker
-        Antworten(DialogResult.OK)
-        Liste.mnuDrucken.PerformClick()
-        Assert.Equal(1, Drucker.Seiten.Count)
+        Dim Seiten As List(Of Bitmap) = PdfDruck(Sub() Liste.mnuDrucken.PerformClick())
+        Assert.True(Seiten.Count > 1)
+        ' Jede Zeile steht ganz auf einer Seite: keine ist unten halb abgeschnitten.
+        Dim Höhen As List(Of Integer) = Seiten.SelectMany(Function(s) Zeilenhöhen(s)).ToList()
+        Assert.Equal(90 + Seiten.Count, Höhen.Count)
+        Assert.All(Höhen, Sub(h) Assert.True(h * 10 > Höhen.Max() * 8, String.Join(" ", Höhen)))
         Liste.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LogbuchQuerMitGanzenZeilen()
+        Dim Haupt As frmHaupt = Anmelden()
+        ' Jedes QSO bricht um (Monos Druckschrift ist größer), beide Teile mit einer Unterlänge (Q).
+        For i = 1 To 30
+            Haupt.txtLocator.Text = "JO62QM"
+            Eintragen("DQ" & i & "AB", Zeit:="14:" & i.ToString("00") & ":00", Frequenz:="7011")
+        Next
+        Dim Seiten As List(Of Bitmap) = PdfDruck(Sub() Haupt.mnuLogGes.PerformClick())
+        Assert.Equal(2, Seiten.Count)
+        ' Zwischen Kopf (zwei Zeilen) und Seitenzahl sind alle Zeilen gleich hoch: keine ist halb.
+        Dim Höhen As List(Of Integer) = Seiten.SelectMany(Function(s) Zeilenhöhen(s).Skip(2).Reverse().Skip(1)).ToList()
+        Assert.All(Höhen, Sub(h) Assert.Equal(Höhen.Max(), h))
+        Beenden()
     End Sub
 
     <Fact>
