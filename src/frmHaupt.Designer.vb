@@ -960,6 +960,7 @@ Partial Class frmHaupt
         '
         Me.DaGrListe.AllowUserToAddRows = False
         Me.DaGrListe.AllowUserToDeleteRows = False
+        Me.DaGrListe.ReadOnly = True
         Me.DaGrListe.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DaGrListe.ContextMenuStrip = Me.ContextListe
         Me.DaGrListe.Location = New System.Drawing.Point(12, 239)

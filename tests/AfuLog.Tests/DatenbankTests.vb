@@ -76,13 +76,20 @@ Public Class DatenbankTests
         Assert.Equal(#12/30/1899 2:30:00 PM#, Haupt.LogViev(0)("Zeit"))
         Assert.Equal("Übernehmen", Haupt.cmdÜbernehmen.Text)
 
-        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(0).Cells(1)
+        ' Zwei Klicks in die aktuelle Zelle öffnen keinen Editor, der die Liste beim Neuladen leert.
+        Eintragen("F5XYZ", Zeit:="14:31:00")
+        Dim Zelle As Rectangle = Haupt.DaGrListe.GetCellDisplayRectangle(1, 0, False)
+        For Each Ereignis As String In {"OnMouseDown", "OnMouseUp", "OnMouseDown", "OnMouseUp"}
+            GetType(Control).GetMethod(Ereignis, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Haupt.DaGrListe, {New MouseEventArgs(MouseButtons.Left, 1, Zelle.X + 5, Zelle.Y + 5, 0)})
+        Next
+        Assert.False(Haupt.DaGrListe.IsCurrentCellInEditMode)
         Antworten(DialogResult.No)
         Haupt.mnuLöschen.PerformClick()
-        Assert.Equal(1, Haupt.LogViev.Count)
+        Assert.Equal(2, Haupt.LogViev.Count)
         Antworten(DialogResult.Yes)
         Haupt.mnuLöschen.PerformClick()
-        Assert.Equal(0, Haupt.LogViev.Count)
+        Assert.Equal(1, Haupt.LogViev.Count)
+        Assert.Equal(1, Haupt.DaGrListe.Rows.Count)
         Beenden()
     End Sub
 
