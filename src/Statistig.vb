@@ -34,7 +34,7 @@ Module Statistig
         Dim c As Integer
         ' Rebuilds the list from scratch, so repeated calls do not pile up entries.
         DOKDAT = ""
-        Do While c <= frmHaupt.LogViev.Count - 1
+        Do While c <= frmHaupt.LogViev.Table.Rows.Count - 1
             DOKNeu = frmHaupt.LogViev.Table.Rows(c).Item("DOK")
             If DOKNeu = "" Then
 
@@ -48,8 +48,8 @@ Module Statistig
     Public Sub DXCCStart()
         DXCCDAT = ""
         Dim c, b As Integer
-        b = frmHaupt.LogViev.Count
-        Do While c < frmHaupt.LogViev.Count
+        b = frmHaupt.LogViev.Table.Rows.Count
+        Do While c < frmHaupt.LogViev.Table.Rows.Count
             ' A callsign shorter than three characters makes Substring throw.
             DXCC.Kenner = frmHaupt.LogViev.Table.Rows(c).Item("Rufzeichen").ToString.Substring(0, 3)
             DXCC.KennerSuchen()

@@ -31,6 +31,8 @@ Public Class frmADIFEx
     Private Sub frmADIFEx_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim Start As Integer
         Dim erg As DialogResult
+        cmdExport.Visible = True
+        cmdAbbrechen.Text = "Abbrechen"
         ' The range is inclusive, e.g. 5 to 9 gives 5 records; the count also sets the progress
         ' maximum, which the last record reaches.
         Start = frmHaupt.Endwert - frmHaupt.Startwert + 1

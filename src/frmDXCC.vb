@@ -43,7 +43,7 @@ Public Class frmDXCC
 
         Gelogt = True
 
-        For N As Integer = 0 To frmHaupt.LogViev.Count - 1
+        For N As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
 
 
             ' Only contacts with QSLan set count as confirmed.

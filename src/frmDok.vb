@@ -33,7 +33,7 @@ Public Class frmDOK
         ListBox1.Items.Clear()
         Be = True
 
-        For N As Integer = 0 To frmHaupt.LogViev.Count - 1
+        For N As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
 
 
             ' Unconfirmed contacts and contacts with an empty district are skipped.

@@ -46,7 +46,7 @@ Partial Public Class frmHaupt
                 End If
                 If DruckAuswa = 5 Then
                     DruckAuswa = 0
-                    Antwort = MsgBox("sollen die " & Endwert - Startwert & " ausgewählten  Einträge zurückgesetzt werden ? ", MsgBoxStyle.OkCancel)
+                    Antwort = MsgBox("sollen die " & Math.Abs(Endwert - Startwert) + 1 & " ausgewählten  Einträge zurückgesetzt werden ? ", MsgBoxStyle.OkCancel)
                     If Antwort = MsgBoxResult.Cancel Then
                         Exit Sub
                     Else
@@ -123,6 +123,7 @@ Partial Public Class frmHaupt
 
             Druckwerte.Rufzeichen = CStr(DaGrListe.Rows(zeile).Cells(1).Value)
             call1 = CStr(DaGrListe.Rows(zeile).Cells(2).Value)
+            If call1 <> "" Then Druckwerte.Rufzeichen = Druckwerte.Rufzeichen & "/" & call1
             Druckwerte.Datum = CDate(DaGrListe.Rows(zeile).Cells(3).Value)
             Druckwerte.Zeit = CDate(DaGrListe.Rows(zeile).Cells(4).Value)
             Druckwerte.Frequenz = CStr(DaGrListe.Rows(zeile).Cells(8).Value)

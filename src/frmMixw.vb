@@ -217,8 +217,7 @@ Public Class frmMixw
 
     Public Sub Max()
         Dim Wert As Integer
-        ' SatzNR becomes the highest existing NR plus one. With no rows, Wert stays 0 and
-        ' numbering starts at 0.
+        ' SatzNR becomes the highest existing NR plus one; a logbook without rows starts at 0.
         SatzNR = 0
         For S As Integer = 0 To frmHaupt.Wertviev.Table.Rows.Count() - 1    'Bestimmung der Maximalen Anzahl von Datensätzen
             Wert = frmHaupt.Wertviev.Table.Rows(S).Item("NR")
@@ -227,7 +226,7 @@ Public Class frmMixw
             End If
         Next S
         SatzNR = SatzNR + 1
-        If Wert = 0 Then
+        If frmHaupt.Wertviev.Table.Rows.Count() = 0 Then
             SatzNR = 0
         End If
     End Sub

@@ -73,6 +73,17 @@ Public Class AdifTests
         Assert.Equal(4, Haupt.LogViev.Count)
         Assert.True(Fehlerknopf)
         Assert.StartsWith("<CALL:5>DK0XX<QSO_DATE:8>20261345", IO.File.ReadAllText(IO.Path.Combine(Werte.Ort, "Fehler.log")))
+
+        ' Ein zweiter Export im selben Lauf, nun der angeklickten Zeilen 1 bis 2, schreibt seine Datei.
+        Dim Auszug As String = IO.Path.Combine(Werte.Ort, "Auszug.adi")
+        Datei(Forms.frmADIFEx.SaveADFI, Auszug)
+        Dann(Sub(f)
+                 Forms.frmADIFEx.cmdExport.PerformClick()
+                 f.Close()
+             End Sub)
+        Haupt.mnuLogau.PerformClick()
+        Klick(Haupt, 0) : Klick(Haupt, 1)
+        Assert.Equal(3, IO.File.ReadAllText(Auszug).Split({"<EOR>"}, StringSplitOptions.None).Length)
         Beenden()
     End Sub
 

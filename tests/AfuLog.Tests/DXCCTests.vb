@@ -34,12 +34,16 @@ Public Class DXCCTests
     <Fact>
     Public Sub StatistikGearbeitetBestaetigtUndAktualisiert()
         Dim Haupt As frmHaupt = Anmelden()
-        Haupt.chkan.Checked = True
         Eintragen("DL1ABC")
         Haupt.chkan.Checked = True
         Eintragen("DK2XY")
-        Haupt.chkan.Checked = False
+        Haupt.chkan.Checked = True
         Eintragen("F5XYZ")
+        ' Die Statistik gilt dem ganzen Logbuch, auch wenn die Liste nach DK2XY gesucht ist.
+        Haupt.txtRufzeichen.Text = "DK2XY"
+        Werte.Sel = 1
+        Taste(Haupt, Keys.F12)
+        Assert.Equal(1, Haupt.LogViev.Count)
         Dim Gearbeitet As String = "", Bestaetigt As String = "", Neu As String = ""
         Dim Liste As String = ""
         Dann(Sub(f)
@@ -60,7 +64,7 @@ Public Class DXCCTests
 
         Assert.Equal("2  gearbeitet", Gearbeitet)
         Assert.Equal("Deutschland,Frankreich", Liste)
-        Assert.Equal("1  bestätigt", Bestaetigt)
+        Assert.Equal("2  bestätigt", Bestaetigt)
         Assert.Equal("2  gearbeitet Deutschland,Frankreich", Neu)
         Beenden()
     End Sub
@@ -78,15 +82,27 @@ Public Class DXCCTests
         Haupt.txtDok.Text = "D01"
         Taste(Haupt.txtDok, Keys.Enter)
         Assert.Equal("", Haupt.lblLand.Text)
+        Haupt.txtDok.Text = "D02"
+        Haupt.chkan.Checked = True
+        Eintragen("DK2XY")
+        ' Bestätigt und neu aufgebaut wird aus dem ganzen Logbuch, auch wenn die Liste gesucht ist.
+        Haupt.txtRufzeichen.Text = "DK2XY"
+        Werte.Sel = 1
+        Taste(Haupt, Keys.F12)
 
-        Dim Gearbeitet As String = ""
+        Dim Gearbeitet As String = "", Bestaetigt As String = ""
         Dann(Sub(f)
+                 Forms.frmDOK.cmdBestätigt.PerformClick()
+                 Bestaetigt = Forms.frmDOK.Label1.Text & " " & String.Join(",", Forms.frmDOK.ListBox1.Items.Cast(Of String))
+                 Werte.DOKDAT = ""
+                 Forms.frmDOK.cmdAktu.PerformClick()
                  Forms.frmDOK.cmdGearbeitet.PerformClick()
                  Gearbeitet = Forms.frmDOK.Label1.Text & " " & String.Join(",", Forms.frmDOK.ListBox1.Items.Cast(Of String))
                  f.Close()
              End Sub)
         Haupt.mnuDOK.PerformClick()
-        Assert.Equal("1  gearbeitet D01", Gearbeitet)
+        Assert.Equal("1  bestätigt D02", Bestaetigt)
+        Assert.Equal("2  gearbeitet D01,D02", Gearbeitet)
         Beenden()
     End Sub
 End Class

@@ -128,6 +128,15 @@ Public Class DatenbankTests
         Assert.Equal("14070", Satz("Frequenz"))
         Assert.Equal(True, Satz("QSLan"))
         Assert.Equal(False, Satz("QSLab"))
+
+        ' Eine zweite Übernahme zählt nach dem QSO mit NR 0 weiter, statt wieder bei 0 zu beginnen.
+        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";F5XYZ;20090702143000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf & ";G4ABC;20090702150000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf)
+        Dann(Sub(f)
+                 Forms.frmMixw.cmdOK.PerformClick()
+                 f.Close()
+             End Sub)
+        Haupt.mnuEigen.PerformClick()
+        Assert.Equal(3, Haupt.LogViev.Count)
         Beenden()
     End Sub
 End Class

@@ -19,12 +19,6 @@ Public Class DruckTests
         End Function
     End Class
 
-    ''' <summary>Ein Klick in die Liste auf diese Zeile.</summary>
-    Private Sub Klick(ByVal Haupt As frmHaupt, ByVal Zeile As Integer)
-        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(Zeile).Cells(1)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Haupt.DaGrListe, {EventArgs.Empty})
-    End Sub
-
     ''' <summary>Die Nummern (1 bis 21, zeilenweise) der Aufkleber auf der Seite, die bedruckt sind.</summary>
     Private Function Belegt(ByVal Seite As Bitmap) As List(Of Integer)
         Dim Plätze As New List(Of Integer)
@@ -182,6 +176,7 @@ Weiter:
         Dim Haupt As frmHaupt = Anmelden()
         Dim Drucker As New Bogen
         Haupt.Kartendruck.PrintController = Drucker
+        Haupt.txtErweiterung.Text = "P"
         Eintragen("DL1AB")
         Eintragen("DL2AB", Zeit:="14:31:00")
         Haupt.mnuKarteAlle.PerformClick()
@@ -198,6 +193,9 @@ Weiter:
         Next
         Assert.True(Dunkel > 10)
         Assert.Equal(Color.White.ToArgb, Drucker.Seiten(0).GetPixel(x - 20, y - 20).ToArgb)
+        ' Die zweite Karte trägt die Erweiterung, DL1AB/P reicht weiter nach rechts als DL2AB.
+        Dim Rechts = Function(Seite As Bitmap) Enumerable.Range(x, Seite.Width - x).Last(Function(i) Enumerable.Range(y, 15).Any(Function(j) Seite.GetPixel(i, j).R < 128))
+        Assert.True(Rechts(Drucker.Seiten(1)) > Rechts(Drucker.Seiten(0)) + 10)
         Beenden()
     End Sub
 
@@ -210,10 +208,16 @@ Weiter:
         Eintragen("DL2AB", Zeit:="14:31:00")
         Haupt.chkab.Checked = True
         Eintragen("DL3AB", Zeit:="14:32:00")
-        ' Drucken -> Rücksetzen: die angeklickten Zeilen 1 bis 2 (neueste zuerst) verlieren die Marke.
+        ' Drucken -> Rücksetzen: die angeklickten Zeilen 2 bis 1 (neueste zuerst) verlieren die Marke;
+        ' die Frage nennt ihre Zahl.
         Haupt.mnuDruckRück.PerformClick()
-        Antworten(DialogResult.OK)
-        Klick(Haupt, 0) : Klick(Haupt, 1)
+        Dim Frage As String = ""
+        Dann(Sub(f)
+                 Frage = CStr(f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f))
+                 f.DialogResult = DialogResult.OK
+             End Sub)
+        Klick(Haupt, 1) : Klick(Haupt, 0)
+        Assert.StartsWith("sollen die 2 ausgewählten", Frage)
         Assert.Equal({False, False, True}, Haupt.LogViev.Cast(Of DataRowView).Select(Function(r) CBool(r("QSLab"))).ToArray())
         ' Ein späterer Klick in die Liste setzt nichts mehr zurück.
         Antworten(DialogResult.OK)

@@ -123,6 +123,12 @@ Module Umgebung
                            End Sub)
     End Sub
 
+    ''' <summary>Ein Klick in die Liste auf diese Zeile.</summary>
+    Sub Klick(ByVal Haupt As frmHaupt, ByVal Zeile As Integer)
+        Haupt.DaGrListe.CurrentCell = Haupt.DaGrListe.Rows(Zeile).Cells(1)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Haupt.DaGrListe, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>
     ''' Eine Taste in einem Feld, wie getippt: löst dessen KeyDown aus.
     ''' </summary>
