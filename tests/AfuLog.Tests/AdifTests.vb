@@ -40,12 +40,16 @@ Public Class AdifTests
         Eintragen("G4ABC", "16.12.2026", "09:05:07", "144300")
         Dim Vorher As String() = Felder(Haupt.LogViev.Table)
 
-        Datei(Forms.frmADIFEx.SaveADFI, Pfad)
-        Dann(Sub(f)
-                 Forms.frmADIFEx.cmdExport.PerformClick()
-                 f.Close()
-             End Sub)
-        Haupt.mnuLogGe.PerformClick()
+        ' Im Dateidialog das Ziel, dann "Exportieren"; Wählen öffnet frmADIFEx.
+        Dim Exportieren = Sub(Ziel As String, Wählen As Action)
+                              Datei(Forms.frmADIFEx.SaveADFI, Ziel)
+                              Dann(Sub(f)
+                                       Forms.frmADIFEx.cmdExport.PerformClick()
+                                       f.Close()
+                                   End Sub)
+                              Wählen()
+                          End Sub
+        Exportieren(Pfad, Sub() Haupt.mnuLogGe.PerformClick())
 
         Leeren(Haupt)
         Dim Importieren = Sub()
@@ -76,13 +80,10 @@ Public Class AdifTests
 
         ' Ein zweiter Export im selben Lauf, nun der angeklickten Zeilen 1 bis 2, schreibt seine Datei.
         Dim Auszug As String = IO.Path.Combine(Werte.Ort, "Auszug.adi")
-        Datei(Forms.frmADIFEx.SaveADFI, Auszug)
-        Dann(Sub(f)
-                 Forms.frmADIFEx.cmdExport.PerformClick()
-                 f.Close()
-             End Sub)
-        Haupt.mnuLogau.PerformClick()
-        Klick(Haupt, 0) : Klick(Haupt, 1)
+        Exportieren(Auszug, Sub()
+                                Haupt.mnuLogau.PerformClick()
+                                Klick(Haupt, 0) : Klick(Haupt, 1)
+                            End Sub)
         Assert.Equal(3, IO.File.ReadAllText(Auszug).Split({"<EOR>"}, StringSplitOptions.None).Length)
         Beenden()
     End Sub
