@@ -135,7 +135,7 @@ Public Class frmMixw
             ' format. Skipped records still advance the progress bar.
             If frmHaupt.LogViev.Count = 0 Then
             Else
-                For d As Integer = 0 To frmHaupt.LogViev.Count - 1
+                For d As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
                     vraum = frmHaupt.LogViev.Table.Rows(d)(1)
                     rdatum = frmHaupt.LogViev.Table.Rows(d)(3)
                     Dim Endzeit As Date = frmHaupt.LogViev.Table.Rows(d)(4)

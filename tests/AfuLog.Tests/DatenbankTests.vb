@@ -137,6 +137,17 @@ Public Class DatenbankTests
              End Sub)
         Haupt.mnuEigen.PerformClick()
         Assert.Equal(3, Haupt.LogViev.Count)
+
+        ' Unter einer Suche nach DL1ABC prüft die Übernahme trotzdem das ganze Logbuch auf doppelte QSOs.
+        Haupt.txtRufzeichen.Text = "DL1ABC"
+        Werte.Sel = 1
+        Taste(Haupt, Keys.F12)
+        Dann(Sub(f)
+                 Forms.frmMixw.cmdOK.PerformClick()
+                 f.Close()
+             End Sub)
+        Haupt.mnuEigen.PerformClick()
+        Assert.Equal(3, Haupt.LogViev.Table.Rows.Count)
         Beenden()
     End Sub
 End Class
