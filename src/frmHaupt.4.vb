@@ -41,6 +41,12 @@ Partial Public Class frmHaupt
                     DruckAuswa = 0
                 End If
                 If DruckAuswa = 4 Then
+                    ' Von unten nach oben angeklickt, wird der Bereich wie beim Drucken umgedreht.
+                    If Endwert < Startwert Then
+                        Dim von As Integer = Startwert
+                        Startwert = Endwert
+                        Endwert = von
+                    End If
                     frmADIFEx.ShowDialog()
                     DruckAuswa = 0
                 End If

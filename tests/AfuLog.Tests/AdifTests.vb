@@ -78,11 +78,12 @@ Public Class AdifTests
         Assert.True(Fehlerknopf)
         Assert.StartsWith("<CALL:5>DK0XX<QSO_DATE:8>20261345", IO.File.ReadAllText(IO.Path.Combine(Werte.Ort, "Fehler.log")))
 
-        ' Ein zweiter Export im selben Lauf, nun der angeklickten Zeilen 1 bis 2, schreibt seine Datei.
+        ' Ein zweiter Export im selben Lauf, nun der von unten nach oben angeklickten Zeilen 2 bis 1,
+        ' schreibt seine Datei.
         Dim Auszug As String = IO.Path.Combine(Werte.Ort, "Auszug.adi")
         Exportieren(Auszug, Sub()
                                 Haupt.mnuLogau.PerformClick()
-                                Klick(Haupt, 0) : Klick(Haupt, 1)
+                                Klick(Haupt, 1) : Klick(Haupt, 0)
                             End Sub)
         Assert.Equal(3, IO.File.ReadAllText(Auszug).Split({"<EOR>"}, StringSplitOptions.None).Length)
         Beenden()
