@@ -116,11 +116,15 @@ Public Class DatenbankTests
         ' Felder: 1 Rufzeichen, 2 Zeitpunkt, 3 Dauer in s, 4 QSL ab, 5 QSL an, 6 Frequenz in Hz, 9 Mode,
         ' 10 RST ab, 11 RST an, 14 Name, 15 QTH, 16 Bemerkung, 17 DOK, 21 Locator
         IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";DL1ABC/P;20090701143000;120;;x;14070000;;;SSB;59;57;;;Hans;Berlin;;D01;;;;JO62QM" & vbCrLf)
-        Dann(Sub(f)
-                 Forms.frmMixw.cmdOK.PerformClick()
-                 f.Close()
-             End Sub)
-        Haupt.mnuEigen.PerformClick()
+        ' Daten → MixW-Übernehmen → eigen, dann "Übernehmen".
+        Dim Übernehmen = Sub()
+                             Dann(Sub(f)
+                                      Forms.frmMixw.cmdOK.PerformClick()
+                                      f.Close()
+                                  End Sub)
+                             Haupt.mnuEigen.PerformClick()
+                         End Sub
+        Übernehmen()
         Dim Satz As DataRowView = Haupt.LogViev(0)
         Assert.Equal("DL1ABC", Satz("Rufzeichen"))
         Assert.Equal("P", Satz("Erweiterung"))
@@ -131,22 +135,14 @@ Public Class DatenbankTests
 
         ' Eine zweite Übernahme zählt nach dem QSO mit NR 0 weiter, statt wieder bei 0 zu beginnen.
         IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";F5XYZ;20090702143000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf & ";G4ABC;20090702150000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf)
-        Dann(Sub(f)
-                 Forms.frmMixw.cmdOK.PerformClick()
-                 f.Close()
-             End Sub)
-        Haupt.mnuEigen.PerformClick()
+        Übernehmen()
         Assert.Equal(3, Haupt.LogViev.Count)
 
         ' Unter einer Suche nach DL1ABC prüft die Übernahme trotzdem das ganze Logbuch auf doppelte QSOs.
         Haupt.txtRufzeichen.Text = "DL1ABC"
         Werte.Sel = 1
         Taste(Haupt, Keys.F12)
-        Dann(Sub(f)
-                 Forms.frmMixw.cmdOK.PerformClick()
-                 f.Close()
-             End Sub)
-        Haupt.mnuEigen.PerformClick()
+        Übernehmen()
         Assert.Equal(3, Haupt.LogViev.Table.Rows.Count)
         Beenden()
     End Sub
