@@ -50,8 +50,8 @@ Module Statistig
         Dim c, b As Integer
         b = frmHaupt.LogViev.Table.Rows.Count
         Do While c < frmHaupt.LogViev.Table.Rows.Count
-            ' A callsign shorter than three characters makes Substring throw.
-            DXCC.Kenner = frmHaupt.LogViev.Table.Rows(c).Item("Rufzeichen").ToString.Substring(0, 3)
+            ' A callsign shorter than three characters is taken whole.
+            DXCC.Kenner = Mid(frmHaupt.LogViev.Table.Rows(c).Item("Rufzeichen").ToString, 1, 3)
             DXCC.KennerSuchen()
             DXCCSuchen()
             c = c + 1

@@ -19,8 +19,8 @@ Public Class frmADIFEx
     Const EHO As String = "<EOH>"
     Const EOR As String = "<EOR>"
     Const Afu As String = "Afulog file exported To ADFI"
-    Const Pro As String = "<PROGRAMID>AfuLog"
-    Const Ver As String = "<PROGRAMVERSION>10.0"
+    Const Pro As String = "<PROGRAMID:6>AfuLog"
+    Const Ver As String = "<PROGRAMVERSION:4>10.0"
     Const ADIF As String = "<ADIF_VER:4>1.00"
     Dim Pfat As String
 

@@ -47,7 +47,13 @@ Public Class frmAlt
         AltCon.Open()
 
         AltAdapter = New OleDbDataAdapter("SELECT * FROM Daten", AltCon)
-        AltAdapter.Fill(AltDataSet, "Daten")
+        ' A file without a Daten table makes Fill throw; AltCon is closed first, so the next Open works.
+        Try
+            AltAdapter.Fill(AltDataSet, "Daten")
+        Catch
+            AltCon.Close()
+            Throw
+        End Try
         AltViev = New DataView(AltDataSet.Tables("Daten"))
         AltViev = New DataView(AltDataSet.Tables("Daten"))
         ' The rows stay in AltDataSet after closing, and AltLaden reads them through AltViev.
@@ -73,7 +79,11 @@ Public Class frmAlt
         openalt.FileName = ""
         openalt.Title = "altes Logbuch auswählen"
 
-        openalt.ShowDialog()
+        ' Cancel closes the form, as there is no logbook to read.
+        If openalt.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
+            Me.Close()
+            Exit Sub
+        End If
 
         Werte.Pfad = openalt.FileName
 
@@ -187,14 +197,19 @@ Public Class frmAlt
                 Betriebsart = W
             End If
 
-            ' Frequency text must convert with CInt; no Try surrounds this conversion.
+            ' Frequency text that does not convert with CInt marks the record as faulty (Y = 1).
             W = Zeilefremd(8)
             If IsDBNull(W) = True Then
                 Frequenz = 0
             Else
                 W = Trim(W)
-                W = CInt(W)
-                Frequenz = W
+                Try
+                    W = CInt(W)
+                    Frequenz = W
+                Catch ex As SystemException
+                    Frequenz = 0
+                    Y = 1
+                End Try
             End If
 
             W = Zeilefremd(9)
@@ -319,9 +334,8 @@ Public Class frmAlt
 
         Label1.Text = "Das alte logbuch wird eingelesen dies kann einige Minuten dauern!"
 
-        ' SatzNR still holds the highest NR found by Max at load time, so any value above 0 means
-        ' the logbook already has entries.
-        If Werte.SatzNR > 0 Then 'Abfrage ob das Logbuch schon Datensetze enthält
+        ' Any row in the table means the logbook already has entries, also a single one with NR 0.
+        If My.Forms.frmHaupt.Wertviev.Table.Rows.Count > 0 Then 'Abfrage ob das Logbuch schon Datensetze enthält
             MessageBox.Show("Sie können nur in eine leere Datenbank laden", " Achtung")
 
             Me.Close() 'Fenster zu

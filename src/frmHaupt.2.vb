@@ -13,9 +13,8 @@ Partial Public Class frmHaupt
         If Fehler = True Then Exit Sub
         ' When Stati is set, the statistics are skipped and the statistics menu is hidden at load.
         If Werte.Einstellung.Stati = False Then
-            ' The call sign needs at least three characters; Substring(0, 3) throws on shorter
-            ' text, and Überprüfen only rejects an empty one.
-            DXCC.Kenner = txtRufzeichen.Text.ToString.Substring(0, 3) 'Rufzeichen 3 Stellig
+            ' The first three characters of the call sign; a shorter call sign is taken whole.
+            DXCC.Kenner = Mid(txtRufzeichen.Text, 1, 3) 'Rufzeichen 3 Stellig
             DXCC.KennerSuchen()
             Statistig.DXCCSuchen()
             ' The district statistic is updated only when a DOK is entered.
@@ -59,9 +58,13 @@ Partial Public Class frmHaupt
         Logcmd.Parameters.AddWithValue("?", chkab.Checked)
         Logcmd.Parameters.AddWithValue("?", chkkeine.Checked)
         Logcmd.Parameters.AddWithValue("?", txtBemerkung.Text)
-        Anzahl = Logcmd.ExecuteNonQuery()
-        Logcmd.Parameters.Clear()
-        LogCon.Close()
+        ' A failed insert still closes LogCon, so the next Open works.
+        Try
+            Anzahl = Logcmd.ExecuteNonQuery()
+        Finally
+            Logcmd.Parameters.Clear()
+            LogCon.Close()
+        End Try
 
         ' Reset so the next Maxwert starts from the table and not from the number just used.
         SatzNR = 0 'Leerer Satz
@@ -78,6 +81,7 @@ Partial Public Class frmHaupt
                        "Frage", MessageBoxButtons.YesNo)
         If MessageBoxResult = DialogResult.No Then Exit Sub
         Dim Zelle As DataGridViewCell = DaGrListe.CurrentCell
+        If Zelle Is Nothing Then Exit Sub
         Dim Zeile As Integer = Zelle.RowIndex
         ' This local SatzNR shadows the class field, so deleting never changes the number Maxwert
         ' starts from.
@@ -91,6 +95,8 @@ Partial Public Class frmHaupt
     End Sub
 
     Sub Ändern()
+        ' An empty list has no current cell and nothing to change.
+        If DaGrListe.CurrentCell Is Nothing Then Exit Sub
         Löschen()
         ' The clock timer stays stopped while a stored QSO is edited; DBAndern and
         ' cmdLöschen_Click start it again.
@@ -298,11 +304,12 @@ Partial Public Class frmHaupt
 
     Sub SuchEinstellung()
         ' Sel holds the number of the field that last had focus. F12 searches on that field.
+        ' Apostrophes in the text are doubled, so they stay inside the filter's quotes.
         Select Case Sel
             Case 1
-                Suchwert = "Rufzeichen = '" & txtRufzeichen.Text & "'"
+                Suchwert = "Rufzeichen = '" & Replace(txtRufzeichen.Text, "'", "''") & "'"
             Case 2
-                Suchwert = "Erweiterung = '" & txtErweiterung.Text & "'"
+                Suchwert = "Erweiterung = '" & Replace(txtErweiterung.Text, "'", "''") & "'"
             Case 3
                 Suchwert = "Datum = '" & txtDatum.Text & "'"
             Case 4
@@ -311,22 +318,22 @@ Partial Public Class frmHaupt
             Case 5
                 Suchwert = "Endzeit = '30.12.1899 " & txtEndZeit.Text & "'"
             Case 6
-                Suchwert = "Name = '" & txtName.Text & "'"
+                Suchwert = "Name = '" & Replace(txtName.Text, "'", "''") & "'"
             Case 7
-                Suchwert = "QTH = '" & txtQTH.Text & "'"
+                Suchwert = "QTH = '" & Replace(txtQTH.Text, "'", "''") & "'"
             Case 8
-                Suchwert = "Betriebsart = '" & cboBetriebsart.Text & "'"
+                Suchwert = "Betriebsart = '" & Replace(cboBetriebsart.Text, "'", "''") & "'"
             Case 9
-                Suchwert = "Frequenz = '" & cboFrequenz.Text & "'"
+                Suchwert = "Frequenz = '" & Replace(cboFrequenz.Text, "'", "''") & "'"
 
             Case 10
-                Suchwert = "DOK = '" & txtDok.Text & "'"
+                Suchwert = "DOK = '" & Replace(txtDok.Text, "'", "''") & "'"
             Case 11
-                Suchwert = "Locator = '" & txtLocator.Text & "'"
+                Suchwert = "Locator = '" & Replace(txtLocator.Text, "'", "''") & "'"
             Case 12
-                Suchwert = "RST = '" & txtRSTan.Text & "'"
+                Suchwert = "RST = '" & Replace(txtRSTan.Text, "'", "''") & "'"
             Case 13
-                Suchwert = "RSTab = '" & txtRSTab.Text & "'"
+                Suchwert = "RSTab = '" & Replace(txtRSTab.Text, "'", "''") & "'"
             Case 15
                 ' CStr of a Boolean gives True or False, which the RowFilter syntax accepts
                 ' without quotes.
@@ -337,7 +344,7 @@ Partial Public Class frmHaupt
                 Suchwert = "KeineQSL = " & CStr(chkkeine.Checked)
 
             Case 17
-                Suchwert = "Bemerkung = '" & txtBemerkung.Text & "'"
+                Suchwert = "Bemerkung = '" & Replace(txtBemerkung.Text, "'", "''") & "'"
 
             ' Fields that set no Sel value, or set an unlisted one, leave the current filter
             ' unchanged.
@@ -527,7 +534,7 @@ Partial Public Class frmHaupt
             End If
             If Einstellung.AutoSuche = True Then
                 ruf = True
-                Suchwert = "Rufzeichen = '" & txtRufzeichen.Text & "'"
+                Suchwert = "Rufzeichen = '" & Replace(txtRufzeichen.Text, "'", "''") & "'"
                 Suchen()
                 If Rufsu = True Then
                     lblLand.ForeColor = Color.Red

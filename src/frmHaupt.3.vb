@@ -450,9 +450,9 @@ Partial Public Class frmHaupt
             Exit Sub
         End If
 
-        X = Einstellung.Locator.ToCharArray
-        ' Reads exactly six characters, so both locators must be at least six long or X(count)
-        ' throws. Letters map A=1 … X=24 either case and digits map to their value. Wert is not
+        X = (Einstellung.Locator & "MM").ToCharArray
+        ' Reads exactly six characters; a four-character locator gets the subsquare MM, the middle
+        ' of its square. Letters map A=1 … X=24 either case and digits map to their value. Wert is not
         ' reset per character, so an unmatched character repeats the previous value.
         For count = 0 To 5
             Select Case X(CInt(count))
@@ -536,7 +536,7 @@ Partial Public Class frmHaupt
         Lon1 = CSng(-180 + 20 * (Z(0) - 1) + 2 * Z(2) + (Z(4) - 1) / 12)
         Lat1 = CSng(-90 + 10 * (Z(1) - 1) + Z(3) + (Z(5) - 1) / 24)
 
-        X = txtLocator.Text.ToString.ToCharArray
+        X = (txtLocator.Text.ToString & "MM").ToCharArray
 
         For count = 0 To 5
             Select Case X(CInt(count))
@@ -842,9 +842,10 @@ Partial Public Class frmHaupt
     End Sub
 
     Private Sub mnuEntfernung_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEntfernung.Click
-        ' Requires a current cell. Column 11 of that row is taken as the locator for the distance
-        ' and map buttons.
+        ' Without a current cell (empty list) nothing happens. Column 11 of that row is taken as
+        ' the locator for the distance and map buttons.
         Dim c As Object = DaGrListe.CurrentCell
+        If c Is Nothing Then Exit Sub
         Dim Cols As Object = c.ColumnIndex
         Dim row As Integer = c.RowIndex
         txtLocator.Text = CStr(DaGrListe.Rows(row).Cells(11).Value)

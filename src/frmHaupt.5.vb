@@ -47,10 +47,11 @@ Partial Public Class frmHaupt
         Next
         ' Halt marks the last collected entry, where the label printing stops.
         Werte.Aufkleberwerte(UBound(Werte.Aufkleberwerte)).Halt = True
-        Dim GesAnz As Integer = Werte.Aufkleberwerte.Length
+        ' Only the collected entries count; with none, the empty entry 0 is neither printed nor marked.
+        Dim GesAnz As Integer = zaehler
         Dim Fenster As MsgBoxResult
         Fenster = MsgBox(CStr(GesAnz) & "  Aufkleber ausgewählt  Druck starten ?", MsgBoxStyle.YesNo)
-        If Fenster = MsgBoxResult.No Then Exit Sub
+        If Fenster = MsgBoxResult.No Or GesAnz = 0 Then Exit Sub
         ' A sheet holds 21 labels, and Werte.AufklAnz of them are taken off the first sheet.
         ' Example: AufklAnz 5 gives Abzug 16; 40 labels leave 24, and CInt(24 / 21 + 1) asks for 2
         ' more sheets.
@@ -305,8 +306,8 @@ Partial Public Class frmHaupt
         size = RectangleF.Inflate(size, 0.0F, -2.0F * writingFont.GetHeight(e.Graphics))
         ' The text area is cut to whole lines of GetHeight. Example: 644 units at a 14-unit line
         ' gives 46 lines.
-        zeichenprozeile = size.Height \ _
-        writingFont.GetHeight(e.Graphics)
+        zeichenprozeile = Int(size.Height / _
+        writingFont.GetHeight(e.Graphics))
         size.Height = zeichenprozeile * _
         frmLogDruck.txtLogDruck.Font.GetHeight(e.Graphics)
         Dim warchar As Integer
@@ -321,10 +322,12 @@ Partial Public Class frmHaupt
             format)
 
             ' The header is drawn at the top margin edge, above the text area made by the inflate.
+            Dim Kopfschrift As New Font("courier New", 8, Drawing.FontStyle.Bold)
             e.Graphics.DrawString(Kopf, _
-                                  New Font("courier New", 8, Drawing.FontStyle.Bold), _
+                                  Kopfschrift, _
                                   Brushes.Black, _
                                   Rand, format)
+            Kopfschrift.Dispose()
 
             format.LineAlignment = StringAlignment.Far
             format.Alignment = StringAlignment.Center

@@ -458,7 +458,8 @@ Public Class frmKartendaten
         SaveFileDialog1.FileName = Werte.Einstellung.Rufzeichen + ".kar"
         ' The dialog's own overwrite prompt is turned off, and the message box below asks instead.
         SaveFileDialog1.OverwritePrompt = False
-        SaveFileDialog1.ShowDialog()
+        ' Cancel saves nothing and keeps KartenOrt.
+        If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
         ' KartenOrt takes the chosen path before the existence check, so it already holds that
         ' path when No is answered.
         Werte.KartenOrt = SaveFileDialog1.FileName
@@ -478,7 +479,8 @@ Public Class frmKartendaten
         ' Same filter and default name as for Speichern, so a file saved there is offered here.
         OpenFileDialog1.Filter = "Kartendaten(*.kar)|*.kar| Alle(*.*)|*.*" 'Filter für die Dateiauswahl
         OpenFileDialog1.FileName = Werte.Einstellung.Rufzeichen + ".kar"
-        OpenFileDialog1.ShowDialog()
+        ' Cancel loads nothing and keeps KartenOrt.
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub
         ' KartenOrt takes the chosen path before the confirmation, also when No is picked.
         Werte.KartenOrt = OpenFileDialog1.FileName
         ' Loading replaces the values in Werte.KartenDat, hence the warning.

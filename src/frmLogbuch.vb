@@ -54,6 +54,8 @@ Public Class frmLogbuch
         ' The cells are read by position. With SELECT * they are 0 NR, 1 Rufzeichen, 2 Passwort, 3
         ' file name.
         Merk = DaGrLogbuch.CurrentCell
+        ' An empty list has no current cell.
+        If Merk Is Nothing Then Exit Sub
         Loe = Merk.RowIndex
         Nr = DaGrLogbuch.Rows(Loe).Cells(0).Value
         Rufz = DaGrLogbuch.Rows(Loe).Cells(1).Value
@@ -134,7 +136,7 @@ Public Class frmLogbuch
         ' MixW is read only after frmLogAuswahl has closed.
         If MixW Then
             If Not File.Exists(Ort + "\MixW" + NeuRufzeichen + ".log") Then
-                File.Create(Ort + "\MixW" + NeuRufzeichen + ".log")
+                File.Create(Ort + "\MixW" + NeuRufzeichen + ".log").Close()
             End If
         End If
     End Sub
@@ -175,6 +177,7 @@ Public Class frmLogbuch
         Dim Datei, Rufz, Kennwort As String
 
         Merk = DaGrLogbuch.CurrentCell
+        If Merk Is Nothing Then Exit Sub
         Zeile = Merk.RowIndex
         Nr = DaGrLogbuch.Rows(Zeile).Cells(0).Value
         Rufz = DaGrLogbuch.Rows(Zeile).Cells(1).Value

@@ -74,6 +74,7 @@ Public Class frmMixw
         cmdOK.Visible = False
         cmdAbbrechen.Visible = False
         Anzahl = 0
+        Fehler = 0
         Dim rdatum As Date
         Dim vraum As String
         Dim LogAnzahl As Integer = frmHaupt.LogViev.Count - 1
@@ -153,6 +154,8 @@ Public Class frmMixw
             proMixw.Value = i
 
         Next i
+        ' Also shown when the last records failed.
+        If Fehler > 0 Then cmdFehler.Visible = True
         cmdAbbrechen.Text = "OK"
         cmdAbbrechen.Visible = True
         Me.Text = "Es wurden  " + CStr(Anzahl) + "  Datensätze übernommen"
@@ -164,17 +167,18 @@ Public Class frmMixw
         MixwDaten.Erweiterung = ""
         ' A suffix shorter than three characters becomes the Erweiterung, e.g. "DL1ABC/P" gives
         ' call "DL1ABC" and extension "P". A prefix shorter than three characters stays part of
-        ' the call, e.g. "F/DL1ABC" stays whole.
+        ' the call, e.g. "F/DL1ABC" stays whole. A part of three or more characters is the call,
+        ' the later one if both are, e.g. "K1A/P" gives "K1A" and "EA8/K1A" gives "K1A".
         Dim res As String() = Rufzeichen.Split("/")
         Dim r As Integer = res.Length
         If res.Length = 1 Then
             MixwDaten.Rufzeichen = Rufzeichen
         End If
         If res.Length = 2 Then
-            If res(0).Length > 3 Then
+            If res(0).Length >= 3 Then
                 MixwDaten.Rufzeichen = res(0)
             End If
-            If res(1).Length > 3 Then
+            If res(1).Length >= 3 Then
                 MixwDaten.Rufzeichen = res(1)
             End If
             If res(1).Length < 3 Then

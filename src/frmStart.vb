@@ -26,14 +26,15 @@ Public Class frmStart
     End Sub
     Private Sub frmStart_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         Dim ellipse As Graphics = Me.CreateGraphics
-        ellipse.FillEllipse(New SolidBrush(Color.Yellow), 0, 0, 600, 300)
+        ellipse.FillEllipse(Brushes.Yellow, 0, 0, 600, 300)
+        ellipse.Dispose()
     End Sub
 
     Private Sub txtNeustart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNeustart.KeyDown
         If e.KeyCode = Keys.Enter Then
             Einstellung.Rufzeichen = txtNeustart.Text
             Start = True
-            System.IO.File.Create("Begin.dat")
+            System.IO.File.Create("Begin.dat").Close()
             ' The callsign names the logbook file, e.g. ABC becomes ABC.mdb.
             Einstellung.Logbuch = txtNeustart.Text + ".mdb"
             frmLogbuch.Show()

@@ -58,14 +58,16 @@ Public Class frmfehlerliste
         ' Shrinks the text area by two line heights at top and bottom, leaving room for the header
         ' and the page number.
         speicher = RectangleF.Inflate(zwischen, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
-        anzahlper = CInt((speicher.Height \ schrift.GetHeight(e.Graphics)))
+        anzahlper = CInt(Int(speicher.Height / schrift.GetHeight(e.Graphics)))
 
         ' Rounds down to whole lines of GetHeight, e.g. 636 high at 16 per line gives 39 lines and 624.
         speicher.Height = anzahlper * RichTextBox1.Font.GetHeight(e.Graphics)
         If nummer >= von AndAlso zuDrucken.Length >= 0 Then
             format.Trimming = StringTrimming.Word
             e.Graphics.DrawString(zuDrucken, schrift, Brushes.Black, speicher, format)
-            e.Graphics.DrawString(Kopf, New System.Drawing.Font("courier New", 8, FontStyle.Bold), Brushes.Black, zwischen, format)
+            Dim Kopfschrift As New System.Drawing.Font("courier New", 8, FontStyle.Bold)
+            e.Graphics.DrawString(Kopf, Kopfschrift, Brushes.Black, zwischen, format)
+            Kopfschrift.Dispose()
             format.LineAlignment = StringAlignment.Far
             format.Alignment = StringAlignment.Center
             e.Graphics.DrawString("S " & CType(nummer, String), schrift, Brushes.Black, zwischen, format)

@@ -39,6 +39,8 @@ Public Class DXCCTests
         Eintragen("DK2XY")
         Haupt.chkan.Checked = True
         Eintragen("F5XYZ")
+        ' Ein Rufzeichen mit nur zwei Zeichen zählt mit seinem Präfix.
+        Eintragen("F5", Zeit:="14:31:00")
         ' Die Statistik gilt dem ganzen Logbuch, auch wenn die Liste nach DK2XY gesucht ist.
         Haupt.txtRufzeichen.Text = "DK2XY"
         Werte.Sel = 1

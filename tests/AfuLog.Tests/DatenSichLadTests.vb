@@ -82,12 +82,22 @@ Public Class DatenSichLadTests
         Werte.KartenDat.RfzFond = Schrift
         Werte.KartenDat.RfzColor = Color.Red
         Karte.cmdRfzColor.BackColor = Color.Red
+        Dim Layout As String = IO.Path.Combine(Werte.Ort, "DL1TST.kar")
+        ' Abbrechen im Dateidialog speichert nichts.
         Antworten(DialogResult.Cancel)
+        Karte.cmdSpeichern.PerformClick()
+        Assert.False(IO.File.Exists(Layout))
+        Datei(Karte.SaveFileDialog1, Layout)
         Karte.cmdSpeichern.PerformClick()
         Werte.KartenDat.RfzFond = New Font("DejaVu Sans", 9)
         Werte.KartenDat.RfzColor = Color.Blue
         Karte.cmdRfzColor.BackColor = Color.Blue
-        Antworten(DialogResult.Cancel, DialogResult.Yes)
+        ' Abbrechen lädt nichts, auch ohne Rückfrage.
+        Antworten(DialogResult.Cancel)
+        Karte.mdLaden.PerformClick()
+        Assert.Equal(Color.Blue.ToArgb, Werte.KartenDat.RfzColor.ToArgb)
+        Datei(Karte.OpenFileDialog1, Layout)
+        Antworten(DialogResult.Yes)
         Karte.mdLaden.PerformClick()
         Assert.Equal(Aufgaben.ZuString(Schrift), Karte.txtRfzFont.Text)
         Assert.Equal(Color.Red.ToArgb, Karte.cmdRfzColor.BackColor.ToArgb)

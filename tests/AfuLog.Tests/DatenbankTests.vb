@@ -10,6 +10,7 @@ Public Class DatenbankTests
         Haupt.txtDatum.Text = "15.12.2026"
         Haupt.txtZeit.Text = "14:30:00"
         Haupt.chkan.Checked = True
+        Haupt.txtName.Text = "O'Brien"
         ' Ohne Frequenz: Meldung, nichts gespeichert.
         Antworten(DialogResult.OK)
         Haupt.cmdÜbernehmen.PerformClick()
@@ -32,10 +33,26 @@ Public Class DatenbankTests
         Haupt.txtZeit.Text = "14:31:00"
         Taste(Haupt, Keys.F12)
         Assert.Equal("Kein Datensatz vorhanden", Haupt.lblLand.Text)
+        ' Ein Name mit Apostroph (6 = Name).
+        Haupt.txtName.Text = "O'Brien"
+        Werte.Sel = 6
+        Taste(Haupt, Keys.F12)
+        Assert.Equal(1, Haupt.LogViev.Count)
 
         Beenden()
         Forms.frmHaupt.Show()
         Assert.Equal("Logbuch für DL1TST mit 1 QSO's", Forms.frmHaupt.Text)
+
+        ' Ein zweites AfuLog hat inzwischen NR 2 in dasselbe Logbuch geschrieben: das Eintragen hier
+        ' scheitert, danach lässt sich das Logbuch trotzdem neu laden.
+        Haupt = Forms.frmHaupt
+        Haupt.LogCon.Open()
+        Haupt.Logcmd.CommandText = "insert into Daten (NR, Rufzeichen, Datum, Zeit, Endzeit, Frequenz) values (2, 'G4ABC', '15.12.2026', '15:00:00', '15:00:00', '14070')"
+        Haupt.Logcmd.ExecuteNonQuery()
+        Haupt.LogCon.Close()
+        Assert.ThrowsAny(Of Exception)(Sub() Eintragen("F5XYZ"))
+        Haupt.mnuNeuLaden.PerformClick()
+        Assert.Equal(2, Haupt.LogViev.Count)
         Beenden()
     End Sub
 
@@ -43,6 +60,10 @@ Public Class DatenbankTests
     Public Sub AltesLogbuchFehlerhafterSatzInFehlerliste()
         Dim Haupt As frmHaupt = Anmelden()
         Dim Meldung As String = ""
+        ' Abbrechen im Dateidialog schließt das Fenster.
+        Antworten(DialogResult.Cancel)
+        Haupt.mnuAlt.PerformClick()
+        Assert.False(Forms.frmAlt.Visible)
         Datei(Forms.frmAlt.openalt, IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Alt.mdb"))
         Dann(Sub(f)
                  Forms.frmAlt.cmdOK.PerformClick()
@@ -51,15 +72,17 @@ Public Class DatenbankTests
              End Sub)
         Haupt.mnuAlt.PerformClick()
 
-        Assert.Equal("1  fehlerhafter Datensatz wurde ausgelassen !", Meldung)
+        Assert.Equal("2  fehlerhafte Datensätze wurde ausgelassen !", Meldung)
         Assert.Equal(1, Haupt.LogViev.Count)
         Dim Satz As DataRowView = Haupt.LogViev(0)
         Assert.Equal("DL1ABC", Satz("Rufzeichen"))
         Assert.Equal(#7/1/2009#, Satz("Datum"))
         Assert.Equal(#12/30/1899 2:45:00 PM#, Satz("Endzeit"))
         Assert.Equal(True, Satz("QSLab"))
-        ' Der Name mit 20 Zeichen passt nicht in das Feld (15).
-        Assert.StartsWith("F5XYZ;", IO.File.ReadAllText(IO.Path.Combine(Werte.Ort, "Fehler.log")))
+        ' Der Name mit 20 Zeichen passt nicht in das Feld (15), "3560 kHz" ist keine ganze Zahl.
+        Dim Fehler() As String = IO.File.ReadAllLines(IO.Path.Combine(Werte.Ort, "Fehler.log"))
+        Assert.StartsWith("F5XYZ;", Fehler(0))
+        Assert.StartsWith("G4ABC;", Fehler(1))
         Beenden()
     End Sub
 
@@ -134,16 +157,19 @@ Public Class DatenbankTests
         Assert.Equal(False, Satz("QSLab"))
 
         ' Eine zweite Übernahme zählt nach dem QSO mit NR 0 weiter, statt wieder bei 0 zu beginnen.
-        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";F5XYZ;20090702143000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf & ";G4ABC;20090702150000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf)
+        IO.File.WriteAllText(IO.Path.Combine(Werte.Ort, "MixWDL1TST.log"), ";F5XYZ;20090702143000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf & ";G4ABC;20090702150000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf &
+                            ";K1A/P;20090702160000;;;;7030000;;;CW;599;599;;;;;;;;;;" & vbCrLf)
         Übernehmen()
-        Assert.Equal(3, Haupt.LogViev.Count)
+        Assert.Equal(4, Haupt.LogViev.Count)
+        ' Ein Rufzeichen aus drei Zeichen vor der Erweiterung bleibt das eigene.
+        Assert.Equal("K1A", Haupt.LogViev(0)("Rufzeichen"))
 
         ' Unter einer Suche nach DL1ABC prüft die Übernahme trotzdem das ganze Logbuch auf doppelte QSOs.
         Haupt.txtRufzeichen.Text = "DL1ABC"
         Werte.Sel = 1
         Taste(Haupt, Keys.F12)
         Übernehmen()
-        Assert.Equal(3, Haupt.LogViev.Table.Rows.Count)
+        Assert.Equal(4, Haupt.LogViev.Table.Rows.Count)
         Beenden()
     End Sub
 End Class

@@ -119,6 +119,10 @@ Public Class EingabeTests
         Haupt.txtLocator.Text = "JO31AB"
         Haupt.cmdEntfernung.PerformClick()
         Assert.Equal("Entfernung = 0 Km", Haupt.lblLand.Text)
+        ' Ein vierstelliger Locator steht für die Mitte seines Feldes.
+        Haupt.txtLocator.Text = "JO62"
+        Haupt.cmdEntfernung.PerformClick()
+        Assert.Equal("Entfernung = 508 Km", Haupt.lblLand.Text)
         Haupt.txtLocator.Text = ""
         Haupt.cmdEntfernung.PerformClick()
         Assert.Equal(" keinen Locator ausgewählt", Haupt.lblLand.Text)

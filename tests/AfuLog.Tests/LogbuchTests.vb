@@ -56,6 +56,21 @@ Public Class LogbuchTests
         Haupt.mnuLogbuch.PerformClick()
         Assert.Equal(1, Zeilen)
         Assert.False(IO.File.Exists(IO.Path.Combine(Werte.Ort, "DL1TST.mdb")))
+
+        ' Auch das letzte Logbuch gelöscht: "Übernehmen" in der leeren Liste tut nichts.
+        Dim Auswahl As frmLogbuch = Forms.frmLogbuch
+        Auswahl.Show()
+        Auswahl.DaGrLogbuch.CurrentCell = Auswahl.DaGrLogbuch.Rows(0).Cells(1)
+        Antworten(DialogResult.Yes)
+        Dann(Sub(f)
+                 Forms.frmPasswort.txtPasswort.Text = "geheim"
+                 Forms.frmPasswort.Button1.PerformClick()
+             End Sub)
+        Antworten(DialogResult.Yes, DialogResult.No)
+        Auswahl.cmdLöschen.PerformClick()
+        Assert.Equal(0, Auswahl.DaGrLogbuch.Rows.Count)
+        Auswahl.cmdÜbernehmen.PerformClick()
+        Auswahl.Close()
         Beenden()
     End Sub
 End Class
