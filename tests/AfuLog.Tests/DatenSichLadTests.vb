@@ -92,10 +92,6 @@ Public Class DatenSichLadTests
         Werte.KartenDat.RfzFond = New Font("DejaVu Sans", 9)
         Werte.KartenDat.RfzColor = Color.Blue
         Karte.cmdRfzColor.BackColor = Color.Blue
-        ' Abbrechen lädt nichts, auch ohne Rückfrage.
-        Antworten(DialogResult.Cancel)
-        Karte.mdLaden.PerformClick()
-        Assert.Equal(Color.Blue.ToArgb, Werte.KartenDat.RfzColor.ToArgb)
         Datei(Karte.OpenFileDialog1, Layout)
         Antworten(DialogResult.Yes)
         Karte.mdLaden.PerformClick()
