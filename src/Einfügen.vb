@@ -6,7 +6,7 @@ Module Einfügen
     ''' name, QTH, DOK and locator of the latest one into Einsetzen. With no QSO found Einsetzen
     ''' keeps its old values. The compare ignores case, like the auto search's RowFilter.
     ''' </summary>
-    Public Sub a()
+    Public Sub FrühereQSOsSuchen()
         ' A view of its own: LogViev may carry the filter of a search. Newest first, as the list.
         Dim Ansicht As New DataView(frmHaupt.LogDataSet.Tables("Daten"), "", "Datum DESC, Zeit DESC", _
                                     DataViewRowState.CurrentRows)

@@ -16,7 +16,7 @@ Public Class frmADIFEx
     Const Bem As String = "<COMMENT:"
     Const QSLan As String = "<QSL_RCVD:"
     Const QSLab As String = "<QSL_SENT:"
-    Const EHO As String = "<EOH>"
+    Const EOH As String = "<EOH>"
     Const EOR As String = "<EOR>"
     Const Afu As String = "Afulog file exported To ADFI"
     Const Pro As String = "<PROGRAMID:6>AfuLog"
@@ -29,15 +29,15 @@ Public Class frmADIFEx
     End Sub
 
     Private Sub frmADIFEx_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim Start As Integer
+        Dim Anzahl As Integer
         Dim erg As DialogResult
         cmdExport.Visible = True
         cmdAbbrechen.Text = "Abbrechen"
         ' The range is inclusive, e.g. 5 to 9 gives 5 records; the count also sets the progress
         ' maximum, which the last record reaches.
-        Start = frmHaupt.Endwert - frmHaupt.Startwert + 1
-        If frmHaupt.Startwert = frmHaupt.Endwert Then Start = 1
-        Me.Text = CStr(Start) & "  Datensätze sollen in ADIF exportiert werden"
+        Anzahl = frmHaupt.Endwert - frmHaupt.Startwert + 1
+        If frmHaupt.Startwert = frmHaupt.Endwert Then Anzahl = 1
+        Me.Text = CStr(Anzahl) & "  Datensätze sollen in ADIF exportiert werden"
         SaveADFI.DefaultExt = ".adi"
         SaveADFI.FileName = Einstellung.Rufzeichen & ".adi"
         SaveADFI.OverwritePrompt = False
@@ -47,7 +47,7 @@ Public Class frmADIFEx
 
         Pfat = SaveADFI.FileName
 
-        ProgressBar1.Maximum = Start
+        ProgressBar1.Maximum = Anzahl
 
     End Sub
 
@@ -58,16 +58,16 @@ Public Class frmADIFEx
         Dim I As Integer
         Dim FL As Integer
 
-        Dim SCDH As String
-        Dim SCDMin As String
-        Dim SCDSek As String
+        Dim EndH As String
+        Dim EndMin As String
+        Dim EndSek As String
 
-        Dim ZDH As String
-        Dim ZDMin As String
-        Dim ZDSek As String
+        Dim ZeitH As String
+        Dim ZeitMin As String
+        Dim ZeitSek As String
 
-        Dim ZDSCDH As String
-        Dim ZDSCDSek As String
+        Dim ZeitText As String
+        Dim EndzeitText As String
         Dim QSLan As String
         Dim QSLab As String
         Me.Cursor = System.Windows.Forms.Cursors.WaitCursor
@@ -113,27 +113,27 @@ Public Class frmADIFEx
             ADIFDaten.Endzeit = frmHaupt.DaGrListe.Rows(I).Cells(5).Value
 
             ' Pads each part to two digits, so 9:05:07 becomes "090507".
-            ZDH = ADIFDaten.Zeit.Hour
-            If ZDH.Length < 2 Then ZDH = "0" & ZDH
+            ZeitH = ADIFDaten.Zeit.Hour
+            If ZeitH.Length < 2 Then ZeitH = "0" & ZeitH
 
-            ZDMin = ADIFDaten.Zeit.Minute
-            If ZDMin.Length < 2 Then ZDMin = "0" & ZDMin
+            ZeitMin = ADIFDaten.Zeit.Minute
+            If ZeitMin.Length < 2 Then ZeitMin = "0" & ZeitMin
 
-            ZDSek = ADIFDaten.Zeit.Second
-            If ZDSek.Length < 2 Then ZDSek = "0" & ZDSek
+            ZeitSek = ADIFDaten.Zeit.Second
+            If ZeitSek.Length < 2 Then ZeitSek = "0" & ZeitSek
 
-            ZDSCDH = ZDH & ZDMin & ZDSek
+            ZeitText = ZeitH & ZeitMin & ZeitSek
 
-            SCDH = ADIFDaten.Endzeit.Hour
-            If SCDH.Length < 2 Then SCDH = "0" & SCDH
+            EndH = ADIFDaten.Endzeit.Hour
+            If EndH.Length < 2 Then EndH = "0" & EndH
 
-            SCDMin = ADIFDaten.Endzeit.Minute
-            If SCDMin.Length < 2 Then SCDMin = "0" & SCDMin
+            EndMin = ADIFDaten.Endzeit.Minute
+            If EndMin.Length < 2 Then EndMin = "0" & EndMin
 
-            SCDSek = ADIFDaten.Endzeit.Second
-            If SCDSek.Length < 2 Then SCDSek = "0" & SCDSek
+            EndSek = ADIFDaten.Endzeit.Second
+            If EndSek.Length < 2 Then EndSek = "0" & EndSek
 
-            ZDSCDSek = SCDH & SCDMin & SCDSek
+            EndzeitText = EndH & EndMin & EndSek
 
             ADIFDaten.Name = frmHaupt.DaGrListe.Rows(I).Cells(6).Value
             ADIFDaten.QTH = frmHaupt.DaGrListe.Rows(I).Cells(7).Value
@@ -181,7 +181,7 @@ Public Class frmADIFEx
             ' Each ADIF field carries its value length in characters, e.g. a name "Hans" gives
             ' "<NAME:4>Hans"; an empty value gives ":0>". Date is yyyyMMdd and both times are
             ' six-digit HHMMSS, matching the fixed lengths 8 and 6.
-            Zeile = Rufzeichen & ADIFDaten.Rufzeichen.Length & ">" & ADIFDaten.Rufzeichen & "<QSO_DATE:8>" & ADIFDaten.Datum.ToString("yyyy") & ADIFDaten.Datum.ToString("MM") & ADIFDaten.Datum.ToString("dd") & "<TIME_ON:6>" & ZDSCDH & "<TIME_OFF:6>" & ZDSCDSek & Nam & ADIFDaten.Name.Length & ">" & ADIFDaten.Name & QTH & ADIFDaten.QTH.Length & ">" & ADIFDaten.QTH & Freq & XFReq.Length & ">" & XFReq & Mode & ADIFDaten.Mode.Length & ">" & ADIFDaten.Mode & DOK & ADIFDaten.DOK.Length & ">" & ADIFDaten.DOK & Loc & ADIFDaten.Locator.Length & ">" & ADIFDaten.Locator & RSTan & ADIFDaten.RSTan.Length & ">" & ADIFDaten.RSTan & RSTab & ADIFDaten.RSTab.Length & ">" & ADIFDaten.RSTab & Bem & ADIFDaten.Bemerkung.Length & ">" & ADIFDaten.Bemerkung & "<QSL_RCVD:1>" & QSLan & "<QSL_SENT:1>" & QSLab & EOR
+            Zeile = Rufzeichen & ADIFDaten.Rufzeichen.Length & ">" & ADIFDaten.Rufzeichen & "<QSO_DATE:8>" & ADIFDaten.Datum.ToString("yyyy") & ADIFDaten.Datum.ToString("MM") & ADIFDaten.Datum.ToString("dd") & "<TIME_ON:6>" & ZeitText & "<TIME_OFF:6>" & EndzeitText & Nam & ADIFDaten.Name.Length & ">" & ADIFDaten.Name & QTH & ADIFDaten.QTH.Length & ">" & ADIFDaten.QTH & Freq & XFReq.Length & ">" & XFReq & Mode & ADIFDaten.Mode.Length & ">" & ADIFDaten.Mode & DOK & ADIFDaten.DOK.Length & ">" & ADIFDaten.DOK & Loc & ADIFDaten.Locator.Length & ">" & ADIFDaten.Locator & RSTan & ADIFDaten.RSTan.Length & ">" & ADIFDaten.RSTan & RSTab & ADIFDaten.RSTab.Length & ">" & ADIFDaten.RSTab & Bem & ADIFDaten.Bemerkung.Length & ">" & ADIFDaten.Bemerkung & "<QSL_RCVD:1>" & QSLan & "<QSL_SENT:1>" & QSLab & EOR
             AnzaPunkte = AnzaPunkte + 1
             Speichern()
 
@@ -213,7 +213,7 @@ Public Class frmADIFEx
         Speichern()
         Zeile = ADIF
         Speichern()
-        Zeile = EHO
+        Zeile = EOH
         Speichern()
 
     End Sub

@@ -122,11 +122,11 @@ Public Class frmAlt
     Public Sub AltLaden()
 
         Dim I As Integer
-        Dim Y As Integer
+        Dim Fehlerhaft As Integer
         Dim Zeilefremd As DataRowView
 
         For I = 1 To Werte.Anzahl
-            Y = 0
+            Fehlerhaft = 0
             Zeilefremd = AltViev(I - 1)
 
             W = Zeilefremd(0)
@@ -197,7 +197,7 @@ Public Class frmAlt
                 Betriebsart = W
             End If
 
-            ' Frequency text that does not convert with CInt marks the record as faulty (Y = 1).
+            ' Frequency text that does not convert with CInt marks the record as faulty (Fehlerhaft = 1).
             W = Zeilefremd(8)
             If IsDBNull(W) = True Then
                 Frequenz = 0
@@ -208,7 +208,7 @@ Public Class frmAlt
                     Frequenz = W
                 Catch ex As SystemException
                     Frequenz = 0
-                    Y = 1
+                    Fehlerhaft = 1
                 End Try
             End If
 
@@ -263,7 +263,7 @@ Public Class frmAlt
             qslan = Zeilefremd(15)
             keineQSL = Zeilefremd(16)
 
-            If Y = 1 Then
+            If Fehlerhaft = 1 Then
                 FehlerListe()
             Else
                 Übernehmen()

@@ -2,7 +2,7 @@ Public Class frmDXCC
 
     Dim A() As String
     Dim B() As String
-    Public Gelogt As Boolean
+    Public Bestätigt As Boolean
     Dim Inh As String = ""
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
@@ -22,7 +22,7 @@ Public Class frmDXCC
         Me.Cursor = Cursors.WaitCursor
         ListBox1.Items.Clear()
 
-        Gelogt = False
+        Bestätigt = False
 
         A = Werte.DXCCDAT.Split(";")
         Label1.ForeColor = Color.Black
@@ -41,7 +41,7 @@ Public Class frmDXCC
         ListBox1.Items.Clear()
         Label1.Text = ""
 
-        Gelogt = True
+        Bestätigt = True
 
         For N As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
 
@@ -92,9 +92,9 @@ WT:
 
         ListBox1.Items.Clear()
 
-        ' Gelogt picks the source: false lists DXCCDAT, true lists Inh; the loop stops before the
+        ' Bestätigt picks the source: false lists DXCCDAT, true lists Inh; the loop stops before the
         ' empty last part.
-        If Gelogt = False Then
+        If Bestätigt = False Then
 
             A = Werte.DXCCDAT.Split(";")
             N = 0

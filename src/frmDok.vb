@@ -2,7 +2,7 @@ Public Class frmDOK
 
     Dim A() As String
     Dim B() As String
-    Dim Be As Boolean
+    Dim Bestätigt As Boolean
     Dim Inh As String = ""
 
     Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
@@ -14,7 +14,7 @@ Public Class frmDOK
 
         Me.Cursor = Cursors.WaitCursor
         ListBox1.Items.Clear()
-        Be = False
+        Bestätigt = False
         ' Werte.DOKDAT ends every entry with ";", so the split leaves an empty last part: "A;B;"
         ' gives 3 parts and a count of 2.
         A = Werte.DOKDAT.Split(";")
@@ -31,7 +31,7 @@ Public Class frmDOK
         Inh = ""
         Me.Cursor = Cursors.WaitCursor
         ListBox1.Items.Clear()
-        Be = True
+        Bestätigt = True
 
         For N As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
 
@@ -82,9 +82,9 @@ WT:
 
         ListBox1.Items.Clear()
 
-        ' Be picks the source: false lists DOKDAT, true lists Inh; the loop stops before the empty
+        ' Bestätigt picks the source: false lists DOKDAT, true lists Inh; the loop stops before the empty
         ' last part.
-        If Be = False Then
+        If Bestätigt = False Then
 
             A = Werte.DOKDAT.Split(";")
             X = 0

@@ -357,9 +357,8 @@ Partial Public Class frmHaupt
     Sub Suchen()
         LogViev.RowFilter = Suchwert
         Aktualisieren()
-        ' When no row matches, Anzeigen builds a new view with no filter, so the full list comes
-        ' back. On the call sign auto search only Rufsu is set, and the caller shows its own
-        ' message.
+        ' When no row matches, Anzeigen clears the filter, so the full list comes back. On the
+        ' call sign auto search only Rufsu is set, and the caller shows its own message.
         If LogViev.Count = 0 Then
             If ruf = True Then
                 Rufsu = True
@@ -372,7 +371,7 @@ Partial Public Class frmHaupt
         End If
     End Sub
 
-    Private Sub ListeAusblendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListe.Click
+    Private Sub mnuListe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuListe.Click
         If mnuListe.Text = "Liste ausblenden" Then
             mnuListe.Text = "Liste einblenden"
             Einstellung.Resthöhe = Height
@@ -416,7 +415,7 @@ Partial Public Class frmHaupt
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmHaupt_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' The database and Karten.dat are both resolved against this directory.
         Ort = System.Environment.CurrentDirectory
@@ -521,7 +520,7 @@ Partial Public Class frmHaupt
 
 
                 Einsetzen.Rufzeichen = txtRufzeichen.Text
-                Einfügen.a()
+                Einfügen.FrühereQSOsSuchen()
                 ' With QSOAnzahl below 1 the handler returns before the auto search, and Rufsu is
                 ' not reset.
                 If QSOAnzahl < 1 Then Exit Sub

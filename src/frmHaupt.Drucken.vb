@@ -296,7 +296,7 @@ Partial Public Class frmHaupt
     ''' </summary>
     Public Sub Druck(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc.PrintPage
 
-        Dim zeichenprozeile As Integer
+        Dim ZeilenProSeite As Integer
         Dim writingFont As Font = frmLogDruck.txtLogDruck.Font
         ' LineLimit draws and counts whole lines only, as Mono's line pitch exceeds GetHeight.
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
@@ -306,9 +306,9 @@ Partial Public Class frmHaupt
         size = RectangleF.Inflate(size, 0.0F, -2.0F * writingFont.GetHeight(e.Graphics))
         ' The text area is cut to whole lines of GetHeight. Example: 644 units at a 14-unit line
         ' gives 46 lines.
-        zeichenprozeile = Int(size.Height / _
+        ZeilenProSeite = Int(size.Height / _
         writingFont.GetHeight(e.Graphics))
-        size.Height = zeichenprozeile * _
+        size.Height = ZeilenProSeite * _
         frmLogDruck.txtLogDruck.Font.GetHeight(e.Graphics)
         Dim warchar As Integer
         Dim warline As Integer

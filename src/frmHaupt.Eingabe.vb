@@ -678,7 +678,7 @@ Partial Public Class frmHaupt
         frmZohne.ShowDialog()
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEinsetzen.Click
+    Private Sub mnuEinsetzen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuEinsetzen.Click
         ' Flips the check mark and stores the new state in the settings.
         If mnuEinsetzen.Checked = True Then
             mnuEinsetzen.Checked = False

@@ -1,5 +1,5 @@
 Public Class frmLocator
-    Private Sub frmLocatorvb_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLocator_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' Opens the dialog 100 px right of and 50 px below the main window's corner.
         Me.Location = New Point(frmHaupt.Location.X + 100, frmHaupt.Location.Y + 50)

@@ -1,6 +1,6 @@
 Public Class frmLogAuswahl
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
+    Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
         ' Hands the checkbox state to the logbook window before this dialog closes.
         frmLogbuch.MixW = Me.ChkMixw.Checked
         Me.Close()

@@ -46,7 +46,7 @@ Public Class frmLogbuch
         MaxNR = MaxNR + 1
     End Sub
     Public Sub DbLöschen()
-        Dim Antwort, Loe, Nr, Zeilen As Integer, Logbuch, Entfernen, Rufz As String
+        Dim Antwort, Zeile, Nr, Zeilen As Integer, Logbuch, Kennwort, Rufz As String
         Dim Merk As DataGridViewCell
 
         Antwort = MessageBox.Show("Das Logbuch  wirklich Löschen?", "Frage", MessageBoxButtons.YesNo)
@@ -56,15 +56,15 @@ Public Class frmLogbuch
         Merk = DaGrLogbuch.CurrentCell
         ' An empty list has no current cell.
         If Merk Is Nothing Then Exit Sub
-        Loe = Merk.RowIndex
-        Nr = DaGrLogbuch.Rows(Loe).Cells(0).Value
-        Rufz = DaGrLogbuch.Rows(Loe).Cells(1).Value
-        Logbuch = DaGrLogbuch.Rows(Loe).Cells(3).Value
-        Entfernen = DaGrLogbuch.Rows(Loe).Cells(2).Value
+        Zeile = Merk.RowIndex
+        Nr = DaGrLogbuch.Rows(Zeile).Cells(0).Value
+        Rufz = DaGrLogbuch.Rows(Zeile).Cells(1).Value
+        Logbuch = DaGrLogbuch.Rows(Zeile).Cells(3).Value
+        Kennwort = DaGrLogbuch.Rows(Zeile).Cells(2).Value
         Zeilen = DaGrLogbuch.Rows.Count
         ' Passwort must hold the user's entry when the dialog returns.
         frmPasswort.ShowDialog()
-        If Passwort <> Entfernen Then
+        If Passwort <> Kennwort Then
             MessageBox.Show("Das Passwort ist Falsch, Löschen wird abgebrochen !")
             Exit Sub
         End If
@@ -72,18 +72,18 @@ Public Class frmLogbuch
         If Zeilen = 1 Then
             Select Case MessageBox.Show("Sie löschen das letzte Logbuch  wirklich Löschen?", "Achtung!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
 
-                Case MsgBoxResult.No
+                Case DialogResult.No
                     Exit Sub
-                Case MsgBoxResult.Yes
+                Case DialogResult.Yes
                     File.Delete(Ort + "\Begin.dat")
             End Select
 
         ElseIf Einstellung.Rufzeichen = Rufz Then
             Select Case MessageBox.Show("Sie löschen das aktuelle Logbuch  wirklich Löschen?", "Achtung!", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
 
-                Case MsgBoxResult.No
+                Case DialogResult.No
                     Exit Sub
-                Case MsgBoxResult.Yes
+                Case DialogResult.Yes
                     MessageBox.Show("Sie müssen nach dem Löschen ein anderes Logbuch übernehmen!", "Achtung!")
                     ' This blocks cmdAbbrechen until another logbook is taken over.
                     letzte = True
@@ -96,8 +96,8 @@ Public Class frmLogbuch
         Bankcmd.CommandText = "delete from Daten where NR =" & Nr
         Anzahl = Bankcmd.ExecuteNonQuery
         BankCon.Close()
-        Loe = MessageBox.Show("auch die Datenbanken Löschen?", "Frage", MessageBoxButtons.YesNo)
-        If Loe = DialogResult.Yes Then
+        Antwort = MessageBox.Show("auch die Datenbanken Löschen?", "Frage", MessageBoxButtons.YesNo)
+        If Antwort = DialogResult.Yes Then
             If File.Exists(Ort + "\" + Logbuch) Then File.Delete(Ort + "\" + Logbuch)
             File.Delete(Ort + "\" + Logbuch)
             ' Related files are named from the callsign: MixW<callsign>.log, <callsign>DOK.dat and

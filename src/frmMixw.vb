@@ -75,8 +75,8 @@ Public Class frmMixw
         cmdAbbrechen.Visible = False
         Anzahl = 0
         Fehler = 0
-        Dim rdatum As Date
-        Dim vraum As String
+        Dim Datum As Date
+        Dim Ruf As String
         Dim LogAnzahl As Integer = frmHaupt.LogViev.Count - 1
         For i As Integer = 0 To Datenanz - 1
             Dim Satz As String = Daten(i)
@@ -137,12 +137,12 @@ Public Class frmMixw
             If frmHaupt.LogViev.Count = 0 Then
             Else
                 For d As Integer = 0 To frmHaupt.LogViev.Table.Rows.Count - 1
-                    vraum = frmHaupt.LogViev.Table.Rows(d)(1)
-                    rdatum = frmHaupt.LogViev.Table.Rows(d)(3)
-                    Dim Endzeit As Date = frmHaupt.LogViev.Table.Rows(d)(4)
-                    If MixwDaten.Rufzeichen = vraum Then
-                        If MixwDaten.Datum = rdatum Then
-                            If MixwDaten.Zeit = Endzeit.ToString("T") Then
+                    Ruf = frmHaupt.LogViev.Table.Rows(d)(1)
+                    Datum = frmHaupt.LogViev.Table.Rows(d)(3)
+                    Dim Startzeit As Date = frmHaupt.LogViev.Table.Rows(d)(4)
+                    If MixwDaten.Rufzeichen = Ruf Then
+                        If MixwDaten.Datum = Datum Then
+                            If MixwDaten.Zeit = Startzeit.ToString("T") Then
                                 GoTo 20
                             End If
                         End If

@@ -16,7 +16,7 @@ Public Class frmStart
         End If
     End Sub
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerStart.Tick
+    Private Sub TimerStart_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerStart.Tick
         ' Stopped first, because ticks keep firing while the modal main window is open.
         TimerStart.Enabled = False
         frmHaupt.ShowDialog()

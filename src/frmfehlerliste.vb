@@ -47,7 +47,7 @@ Public Class frmfehlerliste
     ''' <summary>Seitenweises Drucken des Berichts</summary>
     Sub Druck(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc.PrintPage
         Dim speicher As RectangleF
-        Dim anzahlper As Integer
+        Dim ZeilenProSeite As Integer
         Dim zwischen As RectangleF
         Dim zeilen, verwendet As Integer
 
@@ -58,10 +58,10 @@ Public Class frmfehlerliste
         ' Shrinks the text area by two line heights at top and bottom, leaving room for the header
         ' and the page number.
         speicher = RectangleF.Inflate(zwischen, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
-        anzahlper = CInt(Int(speicher.Height / schrift.GetHeight(e.Graphics)))
+        ZeilenProSeite = CInt(Int(speicher.Height / schrift.GetHeight(e.Graphics)))
 
         ' Rounds down to whole lines of GetHeight, e.g. 636 high at 16 per line gives 39 lines and 624.
-        speicher.Height = anzahlper * RichTextBox1.Font.GetHeight(e.Graphics)
+        speicher.Height = ZeilenProSeite * RichTextBox1.Font.GetHeight(e.Graphics)
         If nummer >= von AndAlso zuDrucken.Length >= 0 Then
             format.Trimming = StringTrimming.Word
             e.Graphics.DrawString(zuDrucken, schrift, Brushes.Black, speicher, format)
