@@ -47,8 +47,7 @@ Module Statistig
 
     Public Sub DXCCStart()
         DXCCDAT = ""
-        Dim c, b As Integer
-        b = frmHaupt.LogViev.Table.Rows.Count
+        Dim c As Integer
         Do While c < frmHaupt.LogViev.Table.Rows.Count
             ' A callsign shorter than three characters is taken whole.
             DXCC.Kenner = Mid(frmHaupt.LogViev.Table.Rows(c).Item("Rufzeichen").ToString, 1, 3)

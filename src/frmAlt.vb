@@ -55,7 +55,6 @@ Public Class frmAlt
             Throw
         End Try
         AltViev = New DataView(AltDataSet.Tables("Daten"))
-        AltViev = New DataView(AltDataSet.Tables("Daten"))
         ' The rows stay in AltDataSet after closing, and AltLaden reads them through AltViev.
         AltCon.Close()
 
@@ -147,7 +146,6 @@ Public Class frmAlt
                 ' value.
                 Datum = "01.01.1900"
             Else
-                W = CDate(W)
                 Datum = CDate(W)
 
             End If
@@ -156,7 +154,6 @@ Public Class frmAlt
             If IsDBNull(W) = True Then
                 Zeit = "00:00:00"
             Else
-                W = CDate(W)
                 Zeit = CDate(W)
             End If
 
@@ -165,7 +162,6 @@ Public Class frmAlt
                 ' A missing end time takes the start time, giving the contact no duration.
                 Endzeit = Zeit
             Else
-                W = CDate(W)
                 Endzeit = CDate(W)
             End If
 
@@ -174,7 +170,6 @@ Public Class frmAlt
                 Name = ""
             Else
                 W = Trim(W)
-                W = W.ToString
 
                 Name = W
             End If
@@ -184,7 +179,6 @@ Public Class frmAlt
                 QTH = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 QTH = W
             End If
 
@@ -193,7 +187,6 @@ Public Class frmAlt
                 Betriebsart = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 Betriebsart = W
             End If
 
@@ -217,7 +210,6 @@ Public Class frmAlt
                 DOK = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 DOK = W
             End If
 
@@ -226,7 +218,6 @@ Public Class frmAlt
                 Locator = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 Locator = W
             End If
 
@@ -235,7 +226,6 @@ Public Class frmAlt
                 RSTan = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 RSTan = W
             End If
 
@@ -244,7 +234,6 @@ Public Class frmAlt
                 RSTab = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 RSTab = W
             End If
 
@@ -253,7 +242,6 @@ Public Class frmAlt
                 Bemerkung = ""
             Else
                 W = Trim(W)
-                W = W.ToString
                 Bemerkung = W
             End If
 

@@ -102,7 +102,6 @@ Partial Public Class frmHaupt
         ' cmdLöschen_Click start it again.
         timZeit.Stop()
         Dim Zelle As Object = DaGrListe.CurrentCell
-        Dim ZS As Object = Zelle.ColumnIndex
         Dim ZE As Integer = Zelle.RowIndex
         ' DBAndern uses this number in its WHERE clause.
         DBWerte.SatzNr = CInt(DaGrListe.Rows(ZE).Cells(0).Value)
@@ -247,8 +246,7 @@ Partial Public Class frmHaupt
         LogCon.Open()
         ' This uses the field SatzNR, not DBWerte.SatzNr, so the field must hold the record's NR
         ' before the call.
-        Dim TBH As String = "UPDATE Daten SET  QSLab = " & DruckEintrag & " WHERE NR = " & SatzNR
-        Logcmd.CommandText = TBH
+        Logcmd.CommandText = "UPDATE Daten SET  QSLab = " & DruckEintrag & " WHERE NR = " & SatzNR
         Anzahl = Logcmd.ExecuteNonQuery()
         LogCon.Close()
     End Sub
@@ -295,10 +293,9 @@ Partial Public Class frmHaupt
 
     Sub Aktualisieren()
         'Anzahl der Datensätze Laden
-        Dim i As Integer = LogViev.Count
         ' The count follows the current RowFilter, so after a search the title shows the matches
         ' only.
-        Text = "Logbuch für " & Einstellung.Rufzeichen & " mit " & CInt(i) & " QSO's"
+        Text = "Logbuch für " & Einstellung.Rufzeichen & " mit " & LogViev.Count & " QSO's"
         LogViev.Sort = "Datum DESC,Zeit DESC "
     End Sub
 

@@ -117,7 +117,6 @@ Partial Public Class frmHaupt
     ''' Clears the printed mark on every row of the range, whatever its current state.
     ''' </summary>
     Public Sub DruckRücksetzen()
-        Dim zaehler As Integer = 0
         Dim lk As Integer
         Dim rk As Integer
         If Endwert < Startwert Then
@@ -177,7 +176,6 @@ Partial Public Class frmHaupt
             Endwert = lk
         End If
 
-        Dim Fill As String
         Dim Laenge As Integer
         Dim Zahl As String
         Dim tchar As Char

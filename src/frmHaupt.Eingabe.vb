@@ -432,20 +432,20 @@ Partial Public Class frmHaupt
 
         Dim Lat1, Lon1, Lat2, Lon2 As Single
         Dim Entfernung As Integer
-        Dim count As Object
+        Dim count As Integer
         Dim Wert As Integer = 0
         If Einstellung.Locator = "" Then
             lblLand.Text = " Eigener Locator nicht eingegeben"
             Exit Sub
         End If
-        If txtLocator.Text.ToString = "" Then
+        If txtLocator.Text = "" Then
             lblLand.Text = " keinen Locator ausgewählt"
             Exit Sub
         End If
         ' Exact text match short-cuts to 0 km. Otherwise equal points would reach Acos with an
         ' argument that Single rounding can push just above 1. The comparison is case-sensitive,
         ' so "jo62qm" against "JO62QM" still runs the formula.
-        If txtLocator.Text.ToString = Einstellung.Locator Then
+        If txtLocator.Text = Einstellung.Locator Then
             lblLand.Text = "Entfernung = 0 Km"
             Exit Sub
         End If
@@ -455,7 +455,7 @@ Partial Public Class frmHaupt
         ' of its square. Letters map A=1 … X=24 either case and digits map to their value. Wert is not
         ' reset per character, so an unmatched character repeats the previous value.
         For count = 0 To 5
-            Select Case X(CInt(count))
+            Select Case X(count)
                 Case "A"c, "a"c
                     Wert = 1
                 Case "B"c, "b"c
@@ -528,7 +528,7 @@ Partial Public Class frmHaupt
 
             End Select
 
-            Z(CInt(count)) = Wert
+            Z(count) = Wert
 
         Next
         ' Fields count from 1 (A=1), hence the "- 1" on the letter terms. Squares add 2° of
@@ -536,10 +536,10 @@ Partial Public Class frmHaupt
         Lon1 = CSng(-180 + 20 * (Z(0) - 1) + 2 * Z(2) + (Z(4) - 1) / 12)
         Lat1 = CSng(-90 + 10 * (Z(1) - 1) + Z(3) + (Z(5) - 1) / 24)
 
-        X = (txtLocator.Text.ToString & "MM").ToCharArray
+        X = (txtLocator.Text & "MM").ToCharArray
 
         For count = 0 To 5
-            Select Case X(CInt(count))
+            Select Case X(count)
                 Case "A"c, "a"c
                     Wert = 1
                 Case "B"c, "b"c
@@ -611,7 +611,7 @@ Partial Public Class frmHaupt
 
             End Select
 
-            Z(CInt(count)) = Wert
+            Z(count) = Wert
         Next
 
         ' The target locator is decoded the same way as the own one. Worked example with this
@@ -846,7 +846,6 @@ Partial Public Class frmHaupt
         ' the locator for the distance and map buttons.
         Dim c As Object = DaGrListe.CurrentCell
         If c Is Nothing Then Exit Sub
-        Dim Cols As Object = c.ColumnIndex
         Dim row As Integer = c.RowIndex
         txtLocator.Text = CStr(DaGrListe.Rows(row).Cells(11).Value)
 

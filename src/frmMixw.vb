@@ -77,7 +77,6 @@ Public Class frmMixw
         Fehler = 0
         Dim Datum As Date
         Dim Ruf As String
-        Dim LogAnzahl As Integer = frmHaupt.LogViev.Count - 1
         For i As Integer = 0 To Datenanz - 1
             Dim Satz As String = Daten(i)
             ' Each line must hold at least 22 semicolon-separated fields, because field index 21
@@ -170,7 +169,6 @@ Public Class frmMixw
         ' the call, e.g. "F/DL1ABC" stays whole. A part of three or more characters is the call,
         ' the later one if both are, e.g. "K1A/P" gives "K1A" and "EA8/K1A" gives "K1A".
         Dim res As String() = Rufzeichen.Split("/")
-        Dim r As Integer = res.Length
         If res.Length = 1 Then
             MixwDaten.Rufzeichen = Rufzeichen
         End If
