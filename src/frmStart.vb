@@ -25,9 +25,9 @@ Public Class frmStart
         Close()
     End Sub
     Private Sub frmStart_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
-        Dim ellipse As Graphics = Me.CreateGraphics
-        ellipse.FillEllipse(Brushes.Yellow, 0, 0, 600, 300)
-        ellipse.Dispose()
+        Dim Grafik As Graphics = Me.CreateGraphics
+        Grafik.FillEllipse(Brushes.Yellow, 0, 0, 600, 300)
+        Grafik.Dispose()
     End Sub
 
     Private Sub txtNeustart_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNeustart.KeyDown

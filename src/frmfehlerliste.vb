@@ -46,36 +46,36 @@ Public Class frmfehlerliste
 
     ''' <summary>Seitenweises Drucken des Berichts</summary>
     Sub Druck(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles doc.PrintPage
-        Dim speicher As RectangleF
+        Dim Textbereich As RectangleF
         Dim ZeilenProSeite As Integer
-        Dim zwischen As RectangleF
+        Dim Rand As RectangleF
         Dim zeilen, verwendet As Integer
 
         Dim schrift As Font = RichTextBox1.Font
         ' LineLimit draws and counts whole lines only, as Mono's line pitch exceeds GetHeight.
         Dim format As New StringFormat(StringFormatFlags.LineLimit)
-        zwischen = Aufgaben.RandInPunkten(e)
+        Rand = Aufgaben.RandInPunkten(e)
         ' Shrinks the text area by two line heights at top and bottom, leaving room for the header
         ' and the page number.
-        speicher = RectangleF.Inflate(zwischen, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
-        ZeilenProSeite = CInt(Int(speicher.Height / schrift.GetHeight(e.Graphics)))
+        Textbereich = RectangleF.Inflate(Rand, 0.0, -2.0 * schrift.GetHeight(e.Graphics))
+        ZeilenProSeite = CInt(Int(Textbereich.Height / schrift.GetHeight(e.Graphics)))
 
         ' Rounds down to whole lines of GetHeight, e.g. 636 high at 16 per line gives 39 lines and 624.
-        speicher.Height = ZeilenProSeite * RichTextBox1.Font.GetHeight(e.Graphics)
+        Textbereich.Height = ZeilenProSeite * RichTextBox1.Font.GetHeight(e.Graphics)
         If nummer >= von AndAlso zuDrucken.Length >= 0 Then
             format.Trimming = StringTrimming.Word
-            e.Graphics.DrawString(zuDrucken, schrift, Brushes.Black, speicher, format)
+            e.Graphics.DrawString(zuDrucken, schrift, Brushes.Black, Textbereich, format)
             Dim Kopfschrift As New System.Drawing.Font("courier New", 8, FontStyle.Bold)
-            e.Graphics.DrawString(Kopf, Kopfschrift, Brushes.Black, zwischen, format)
+            e.Graphics.DrawString(Kopf, Kopfschrift, Brushes.Black, Rand, format)
             Kopfschrift.Dispose()
             format.LineAlignment = StringAlignment.Far
             format.Alignment = StringAlignment.Center
-            e.Graphics.DrawString("S " & CType(nummer, String), schrift, Brushes.Black, zwischen, format)
+            e.Graphics.DrawString("S " & nummer, schrift, Brushes.Black, Rand, format)
         End If
         format.Trimming = StringTrimming.Word
         ' verwendet gets the number of characters that fit; they are cut off so the next page
         ' continues there.
-        Call e.Graphics.MeasureString(zuDrucken, schrift, speicher.Size, format, verwendet, zeilen)
+        Call e.Graphics.MeasureString(zuDrucken, schrift, Textbereich.Size, format, verwendet, zeilen)
         zuDrucken = zuDrucken.Substring(verwendet)
         nummer = nummer + 1
         ' Pages before the chosen start page are measured but not drawn; the recursive call
