@@ -179,7 +179,6 @@ Partial Public Class frmHaupt
         Dim Laenge As Integer
         Dim Zahl As String
         Dim tchar As Char
-        Dim zeile As String
         Dim qslab As String
         Dim qslan As String
         Dim keineqsl As String
